@@ -47,6 +47,10 @@ Module Module1
     Public uc1, uc2, uc3, uc4, uc5, uc6, uc7, uc8, uc9, uc10 As String
     Public uc11, uc12, uc13, uc14, uc15, uc16, uc17, uc18, uc19, uc20 As String
     Public uc21, uc22, uc23, uc24, uc25, uc26, uc27, uc28, uc29 As String
+    ''' <summary>
+    ''' Raw CSV text for one company, named in the column order read by Value_Momentum_Load. Numeric
+    ''' fields are converted with Val only where used, so blanks count as 0.
+    ''' </summary>
     Public ucbw, ucbx, ucby, ucb61, ucbz, ucb2, ucb3, ucb11, ucb1, ucb29, ucb65, ucb66 As String
     Public ubs, upl, ucf, ura, uqr As String
     Public up1bs, up1pl, up1cf, up1ra, up1qr As String
@@ -64,6 +68,12 @@ Module Module1
     Public ucb26, ucb27, ucb28, ucb45, ucb71, ucb54, ucb55, ucb25, ucb40x, ucb72, uxp3, uxp4 As String
     Public ubva, uitr As String
     Public ucb74, ucb75, ucb76 As String
+
+    Public done As Boolean
+    Public clicked As Boolean
+    Public source_file_name, current_selection As String
+    Public line1 As Boolean
+    Public last_line(1) As String
 
     ''' <summary>
     ''' Copies the statement and period boxes from project. para_edit fills the same variables from
