@@ -87,9 +87,9 @@ Partial Class break_interest
         Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(22, 148)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(203, 13)
+        Me.Label3.Size = New System.Drawing.Size(126, 13)
         Me.Label3.TabIndex = 22
-        Me.Label3.Text = "Break Even Interest Rate in %"
+        Me.Label3.Text = "Interest Rate in %"
         Me.Label4.AutoSize = True
         Me.Label4.Font = New System.Drawing.Font("Arial", 12.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.Color.Blue
@@ -106,7 +106,7 @@ Partial Class break_interest
         Me.Controls.Add(Me.Panel1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "break_interest"
-        Me.Text = "interest"
+        Me.Text = "rate"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()

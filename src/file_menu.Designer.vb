@@ -44,14 +44,13 @@ Partial Class file_menu
         '
         'butx
         '
-        Me.butx.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.butx.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.butx.Location = New System.Drawing.Point(514, 190)
         Me.butx.Name = "butx"
         Me.butx.Size = New System.Drawing.Size(127, 32)
         Me.butx.TabIndex = 1
         Me.butx.Text = ". EQU File"
-        Me.butx.UseVisualStyleBackColor = False
+        Me.butx.UseVisualStyleBackColor = True
         '
         'cc1
         '
@@ -63,14 +62,13 @@ Partial Class file_menu
         '
         'buty
         '
-        Me.buty.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.buty.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.buty.Location = New System.Drawing.Point(514, 240)
         Me.buty.Name = "buty"
         Me.buty.Size = New System.Drawing.Size(127, 32)
         Me.buty.TabIndex = 3
         Me.buty.Text = "Copy To"
-        Me.buty.UseVisualStyleBackColor = False
+        Me.buty.UseVisualStyleBackColor = True
         '
         'cc2
         '
