@@ -1,0 +1,88 @@
+Public Class Value_Buy_2
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Refresh()
+        Me.Close()
+        Me.Dispose()
+        Refresh()
+    End Sub
+
+    Private Sub Value_Buy_2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Refresh()
+
+        'This is code for FILE READ and COMMA SEPARATED string PARSE
+
+        Dim myreader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name) 'reads input file
+
+        Dim currentRow As String() 'temporary string() for parsing
+
+        myreader.Delimiters = New String() {","} '---specifies delimiter in input data file as ","---
+
+        ' Only the fields this form uses are read; each row overwrites them, so the last row is kept.
+        Do Until myreader.EndOfData 'data file is read till end
+
+            currentRow = myreader.ReadFields 'declares & read each line of data in a temporary string 
+            ucbw = currentRow(0) 'this loads the data into final string array
+            ucbx = currentRow(1)
+            ucby = currentRow(2)
+            ucb61 = currentRow(3)
+            ucbz = currentRow(4)
+            ucb1 = currentRow(8)
+            ucb36 = currentRow(68)
+            ucb47 = currentRow(90)
+            ucb4 = currentRow(109)
+            ucb6 = currentRow(111)
+            ubva = currentRow(117)
+        Loop
+        myreader.Close()
+        myreader.Dispose()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Refresh()
+
+        lf = vbCrLf
+        zzz = ""
+
+        Dim s As String = "------------------------------------------------------------------" & lf & lf
+        Dim scr As String = "                VALUE BUY (2)" & lf & lf
+        Dim fln As String = "File Name : " & file_name & lf & lf
+        Dim dat As String = "Date : " & Format(Date.Today, "dd MMMM yyyy") & lf & lf
+        Dim stk As String = "Company:      " & ucbw & lf & lf
+        Dim sti As String = "Stick No.:      " & ucbx & lf & lf
+        Dim sec As String = "Stock Exchange:      " & ucby & lf & lf
+        Dim ref As String = "Reference:      " & ucb61 & lf & lf
+        Dim cmp As String = "CMP:      " & ucb1 & lf & lf
+
+        zzz = scr & fln & dat & stk & sti & sec & ref & cmp
+
+        Dim sut As String = ""
+        Dim suc As String = ""
+        Dim sud As String = ""
+        Dim sue As String = ""
+
+        Dim y As Integer = 0
+
+        ' Normalized ROE is ROE divided by P/BV, as normal_roe computes it.
+        If (Val(ucb4) / (Val(ucb1) / Val(ubva)) > 15) Then y = y + 1 : sut = " Normalized ROE > 15:      True" & lf & lf Else sut = " Normalized ROE > 15:      False" & lf & lf
+        ' The earnings yield in % is EPS over CMP; field 4 is the risk free return in %.
+        If (100 * Val(ucb6) / Val(ucb1) > Val(ucbz)) Then y = y + 1 : suc = " Earning Yield > Risk Free Return:      True" & lf & lf Else suc = " Earning Yield > Risk Free Return:      False" & lf & lf
+        If (Val(ucb47) > 0) Then y = y + 1 : sud = " Dividend per Share > 0:      True" & lf & lf Else sud = " Dividend per Share > 0:      False" & lf & lf
+        If (Val(ucb6) > Val(ucb36)) Then y = y + 1 : sue = " EPS > EPS_2_Year_Back:      True" & lf & lf Else sue = " EPS > EPS_2_Year_Back:      False" & lf & lf
+
+        If y = 4 Then a1 = "Total Points out of 4 = " & y.ToString & "  Value Buy : BUY" & lf Else a1 = "Total Points out of 4 = " & y.ToString & "  Not a Value Buy." & lf
+
+        zzz = zzz & s & sut & suc & sud & sue & s & a1
+
+        Dim q As String = "Note :" & lf & lf
+        Dim wr As String = "Read this Valuation Report in Conjunction with Other Funda Programs + Technicals." & lf & lf
+        Dim hold As String = "If Buy, then Hold the Stock Till Value Comes Out." & lf & lf
+        Dim ff As String = "This Criteria is suitably modified to suit available parameters." & lf
+        zzz = zzz & lf & s & q & wr & hold & ff
+
+        Report_Form.ShowDialog()
+
+    End Sub
+
+
+End Class
