@@ -59,7 +59,7 @@ Partial Class compare
         Me.TextBox1.Size = New System.Drawing.Size(705, 33)
         Me.TextBox1.TabIndex = 86
         Me.TextBox1.TabStop = False
-        Me.TextBox1.Text = "SECTOR COMPARISON METHOD / DISPLAY OF VARIABLES"
+        Me.TextBox1.Text = "SECTOR COMPARISON METHOD"
         '
         'Panel1
         '
