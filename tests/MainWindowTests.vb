@@ -1,3 +1,9 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Runtime.Remoting.Messaging
+Imports System.Runtime.Remoting.Proxies
+Imports System.Threading
+
 Public Class MainWindowTests
 
     <Fact>
@@ -15,5 +21,119 @@ Public Class MainWindowTests
         Assert.Equal(Dir, apppathx)
         main.Close()
     End Sub
+
+    <Fact>
+    Public Sub ExitButtonAndInfoExitEndTheProgram()
+        ' Where to click: the main window's own layout, read here, relative to the window.
+        UseSample()
+        Dim main = AppForms.Valuation_Shares
+        main.Show()
+        Dim info = main.FundaToolStripMenuItem
+        Dim exitButton = main.PointToClient(main.Button2.PointToScreen(Middle(main.Button2.ClientRectangle)))
+        Dim infoMenu = main.PointToClient(main.MenuStrip1.PointToScreen(Middle(info.Bounds)))
+        info.ShowDropDown()
+        Dim exitItem = main.PointToClient(info.DropDown.PointToScreen(Middle(main.ExitToolStripMenuItem.Bounds)))
+        info.HideDropDown()
+        main.Close()
+        Assert.True(EndsAfterClicks(exitButton), "EXIT did not end the program")
+        Assert.True(EndsAfterClicks(infoMenu, exitItem), "Info > Exit did not end the program")
+    End Sub
+
+    <Fact>
+    Public Sub LearnReferencesAndDisclaimerOpenTheirPages()
+        UseSample()
+        Dim main = AppForms.Valuation_Shares
+        main.Show()
+        Dim opened As New List(Of String)
+        Dim record = Function(f As Form)
+                         opened.Add(f.GetType().Name)
+                         f.Close()
+                         Return True
+                     End Function
+        Dim learnPages = Navigations(AppForms.learn.WebBrowser1)
+        Dim referencePages = Navigations(AppForms.references.WebBrowser1)
+        Modal(Sub() main.Button1.PerformClick(), record)
+        Modal(Sub() main.ReferencesToolStripMenuItem.PerformClick(), record)
+        Modal(Sub() main.DisclaimerToolStripMenuItem.PerformClick(), record)
+        Assert.Equal({"learn", "references", "disclaimer"}, opened.ToArray())
+        Assert.Equal({Dir & "\learn\learn.htm"}, learnPages.ToArray())
+        Assert.Equal({Dir & "/references.htm"}, referencePages.ToArray())
+        Assert.Contains("How to use the program", File.ReadAllText(learnPages(0)))
+        Assert.Contains("Piotroski", File.ReadAllText(referencePages(0)))
+        main.Close()
+    End Sub
+
+    Private Function Middle(r As Drawing.Rectangle) As Drawing.Point
+        Return New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+    End Function
+
+    ''' <summary>
+    ''' Starts the program as a user does (from the data folder, on this display), clicks the given
+    ''' points of its main window in turn (xdotool) and tells whether the program then ended.
+    ''' </summary>
+    Private Function EndsAfterClicks(ParamArray points As Drawing.Point()) As Boolean
+        Dim others As String() = Xdotool("search --onlyvisible --name ^``$")
+        Dim app = Process.Start(New ProcessStartInfo("mono", "ValuationShares.exe") With {.WorkingDirectory = Dir, .UseShellExecute = False})
+        Try
+            Dim window As String = Nothing
+            For k As Integer = 1 To 60
+                window = Xdotool("search --onlyvisible --name ^``$").Except(others).FirstOrDefault()
+                If window IsNot Nothing Then Exit For
+                Thread.Sleep(250)
+            Next
+            Assert.NotNull(window)
+            Thread.Sleep(500)
+            Assert.False(app.HasExited)
+            For Each p As Drawing.Point In points
+                Xdotool("mousemove --window " & window & " " & p.X & " " & p.Y & " click 1")
+                Thread.Sleep(500)
+            Next
+            Return app.WaitForExit(10000)
+        Finally
+            If Not app.HasExited Then app.Kill()
+        End Try
+    End Function
+
+    Private Function Xdotool(args As String) As String()
+        Dim run = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim output As String = run.StandardOutput.ReadToEnd()
+        run.WaitForExit()
+        Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    ''' <summary>
+    ''' Mono's WebBrowser has no HTML engine here: Navigate hands the address to a null engine, which
+    ''' drops it. This puts a recorder in the engine's place and returns the addresses navigated to.
+    ''' </summary>
+    Private Function Navigations(browser As WebBrowser) As List(Of String)
+        Dim host = GetType(WebBrowser).BaseType.GetField("webHost", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim pages As New List(Of String)
+        host.SetValue(browser, New Recorder(host.FieldType, pages).GetTransparentProxy())
+        Return pages
+    End Function
+
+    Private Class Recorder
+        Inherits RealProxy
+        Private ReadOnly pages As List(Of String)
+
+        Public Sub New(t As Type, pages As List(Of String))
+            MyBase.New(t)
+            Me.pages = pages
+        End Sub
+
+        Public Overrides Function Invoke(msg As IMessage) As IMessage
+            Dim c = CType(msg, IMethodCallMessage)
+            Dim m = CType(c.MethodBase, MethodInfo)
+            Dim result As Object = Nothing
+            If m.Name = "get_Navigation" Then
+                result = New Recorder(m.ReturnType, pages).GetTransparentProxy()
+            ElseIf m.Name = "Go" Then
+                pages.Add(CStr(c.InArgs(0)))
+            ElseIf m.ReturnType.IsValueType AndAlso m.ReturnType.FullName <> "System.Void" Then
+                result = Activator.CreateInstance(m.ReturnType)
+            End If
+            Return New ReturnMessage(result, Nothing, 0, c.LogicalCallContext, c)
+        End Function
+    End Class
 
 End Class
