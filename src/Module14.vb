@@ -84,11 +84,11 @@ Module Module14
                     y = ((c / d) - 1) * 100
                     If cc = 0 Then cc = 1
                     z = ((d / cc) - 1) * 100
-                    ' gp equals e, so ds is the lower of the two latest yearly growth rates,
-                    ' floored at 0. For 12 and 8 it is 8, and for -3 and 5 it is 0.
+                    ' ds is the lowest of the four yearly growth rates, floored at 0. For 12, 8,
+                    ' 9 and 10 it is 8, and for -3, 5, 6 and 7 it is 0.
                     e = Math.Min(w, x)
                     Dim gp, ds As Double
-                    gp = Math.Min(w, x)
+                    gp = Math.Min(y, z)
                     ds = Math.Min(e, gp)
                     ds = Math.Round(ds, 2)
                     If ds < 0 Then ds = 0

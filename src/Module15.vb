@@ -119,7 +119,7 @@ Module Module15
             End If
 
             If a1 = "Operating Profit Margin(%)" Then
-                project_Y_Edit.cb21x.Text = Val(a4)
+                project_Y_Edit.cb21x.Text = Val(a3)
             End If
 
 

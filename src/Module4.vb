@@ -81,7 +81,7 @@ Module Module4
                 c9 = (c4 / c5 - 1) * 100
                 'added on sept 12, 2021
                 c10 = Math.Min(c6, c7)
-                c11 = Math.Min(c6, c7)
+                c11 = Math.Min(c8, c9)
                 c12 = Math.Min(c10, c11)
                 c12 = Math.Round(c12, 2)
                 If c12 < 0 Then c12 = 0

@@ -101,7 +101,7 @@ Module Module5
                 End If
 
                 If a1 = "Operating Profit Margin(%)" Then
-                    project_Y.cb21x.Text = a4
+                    project_Y.cb21x.Text = a3
                 End If
 
                 If a1 = "Operating Profit Margin(%)" Then
