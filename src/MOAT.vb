@@ -259,7 +259,7 @@ Public Class Moat
             p5 = " ROCE > = 2 * GOI_Bond:      False" + lf + lf
         End If
 
-        If Val(ucb12) >= Val(ucb56) Then
+        If Val(ucb12) >= 1.3 * Val(ucb56) Then
             r = r + 1
             p6 = " CAGR_EPS_5_Year > = 1.3 * CAGR_EPS_Sector_5_year:      True" + lf + lf
         Else

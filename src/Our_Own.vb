@@ -408,7 +408,7 @@ Public Class Our_Own
             puc24 = " Decrease in Contingent Liability in Last 5 Year:      False" & lf & lf
         End If
         ' Every listed value must be positive. A blank field reads as 0 and fails this check.
-        If Val(ucb1) > 0 And Val(ucb36) > 0 And Val(ucb37) > 0 And Val(ucb38) > 0 And Val(ucb39) > 0 Then
+        If Val(ucb6) > 0 And Val(ucb36) > 0 And Val(ucb37) > 0 And Val(ucb38) > 0 And Val(ucb39) > 0 Then
             i = i + 1
             puc26 = " No Loss in Last 5 Year:      True" & lf & lf
         Else
