@@ -63,6 +63,23 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    <Fact>
+    Public Sub ExcelTemplateStartsExcelWithTheTemplate()
+        UseSample()
+        Dim log As String = Path.GetTempFileName()
+        Environment.SetEnvironmentVariable("EXCEL_STUB_LOG", log)
+        Dim main = AppForms.Valuation_Shares
+        main.Show()
+        main.TempleteToolStripMenuItem.PerformClick()
+        For k As Integer = 1 To 100
+            If File.ReadAllText(log) <> "" Then Exit For
+            Thread.Sleep(100)
+        Next
+        Environment.SetEnvironmentVariable("EXCEL_STUB_LOG", Nothing)
+        Assert.Equal("opened " & Path.Combine(Dir, "template.xls") & vbLf, File.ReadAllText(log))
+        main.Close()
+    End Sub
+
     Private Function Middle(r As Drawing.Rectangle) As Drawing.Point
         Return New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
     End Function
