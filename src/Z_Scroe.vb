@@ -336,8 +336,8 @@ Public Class Z_Scroe
         ' example, EPS 5, 1,000,000 shares and 40 give 2,000,000, which is then divided by cb70.
         rkf = rkf / Val(cb70n)
 
-        'ebit as multiplied to total assets
-        rkg = Val(cb69n) / Val(cb70n)
+        'ebit (margin x sales / 100) to total assets
+        rkg = Val(cb69n) * Val(cb13n) / 100 / Val(cb70n)
 
         'mcap to total liability (fixed liability)
         rkh = Val(cb1n) * Val(cb10n)

@@ -151,10 +151,7 @@ Public Class share_cyclical
         Dim mcap_line As String = "Intrinsic Value of Market Cap:      " & iv1 & lf & lf & empty_line
         Dim share_line As String = "Intrinsic Value of Share:      " & iv & lf
 
-        ' Whatever a4 to a18 hold at this point goes into the report between the real growth line
-        ' and the EV line.
-        zzz = zzz + a1 + a2 + a3 + a4 + a5 + a6 + a7 + a8 + a9 + a10 + a11 + a12
-        zzz = zzz + a13 + a14 + a15 + a16 + a17 + a18 + ev_line + mcap_line + share_line
+        zzz = zzz + a1 + a2 + a3 + ev_line + mcap_line + share_line
 
         Dim lf1 As String = "Note :" & lf & lf
         Dim lf2 As String = "If Buy, then Hold the Stock Till Primary Value Comes Out." & lf & lf
