@@ -38,7 +38,7 @@ Public Class ValuationScreensTests
         UseSample()
         Dim f As New share_DDM
         f.Show()
-        Dim growth As Single = CSng(Math.Round(CSng(Val(f.cb5.Text) / 100) * Val(f.cb4.Text), 2))
+        Dim growth As Single = CSng(Math.Round(CSng(CSng(Val(f.cb5.Text) / 100) * Val(f.cb4.Text)), 2))
         Dim eps1 As Double = Math.Round(Val(f.cb6.Text) * CSng(growth / 100 + 1), 2)
         Dim report = Modal(Sub() f.Button2.PerformClick())(0)
         Assert.Equal("Expected Growth in Income per Year in %:      " & growth, LineOf(report, "Expected Growth"))
