@@ -1,7 +1,5 @@
 Imports System.Linq
 Imports System.Reflection
-Imports System.Runtime.Remoting.Messaging
-Imports System.Runtime.Remoting.Proxies
 Imports System.Threading
 
 Public Class MainWindowTests
@@ -50,8 +48,8 @@ Public Class MainWindowTests
                          f.Close()
                          Return True
                      End Function
-        Dim learnPages = Navigations(AppForms.learn.WebBrowser1)
-        Dim referencePages = Navigations(AppForms.references.WebBrowser1)
+        Dim learnPages = NavigationRecorder.Watch(AppForms.learn.WebBrowser1)
+        Dim referencePages = NavigationRecorder.Watch(AppForms.references.WebBrowser1)
         Modal(Sub() main.Button1.PerformClick(), record)
         Modal(Sub() main.ReferencesToolStripMenuItem.PerformClick(), record)
         Modal(Sub() main.DisclaimerToolStripMenuItem.PerformClick(), record)
@@ -117,40 +115,5 @@ Public Class MainWindowTests
         run.WaitForExit()
         Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
-
-    ''' <summary>
-    ''' Mono's WebBrowser has no HTML engine here: Navigate hands the address to a null engine, which
-    ''' drops it. This puts a recorder in the engine's place and returns the addresses navigated to.
-    ''' </summary>
-    Private Function Navigations(browser As WebBrowser) As List(Of String)
-        Dim host = GetType(WebBrowser).BaseType.GetField("webHost", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Dim pages As New List(Of String)
-        host.SetValue(browser, New Recorder(host.FieldType, pages).GetTransparentProxy())
-        Return pages
-    End Function
-
-    Private Class Recorder
-        Inherits RealProxy
-        Private ReadOnly pages As List(Of String)
-
-        Public Sub New(t As Type, pages As List(Of String))
-            MyBase.New(t)
-            Me.pages = pages
-        End Sub
-
-        Public Overrides Function Invoke(msg As IMessage) As IMessage
-            Dim c = CType(msg, IMethodCallMessage)
-            Dim m = CType(c.MethodBase, MethodInfo)
-            Dim result As Object = Nothing
-            If m.Name = "get_Navigation" Then
-                result = New Recorder(m.ReturnType, pages).GetTransparentProxy()
-            ElseIf m.Name = "Go" Then
-                pages.Add(CStr(c.InArgs(0)))
-            ElseIf m.ReturnType.IsValueType AndAlso m.ReturnType.FullName <> "System.Void" Then
-                result = Activator.CreateInstance(m.ReturnType)
-            End If
-            Return New ReturnMessage(result, Nothing, 0, c.LogicalCallContext, c)
-        End Function
-    End Class
 
 End Class

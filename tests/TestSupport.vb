@@ -1,5 +1,7 @@
 Imports System.Collections.Generic
 Imports System.Reflection
+Imports System.Runtime.Remoting.Messaging
+Imports System.Runtime.Remoting.Proxies
 
 ''' <summary>
 ''' Runs the program's screens as the menus open them: the data folder as working directory, and
@@ -102,3 +104,39 @@ Friend Module TestSupport
     End Function
 
 End Module
+
+''' <summary>
+''' Stands between a WebBrowser and Mono's browser engine, which draws nothing here, and keeps the
+''' address of each page the browser is sent to.
+''' </summary>
+Friend Class NavigationRecorder
+    Inherits RealProxy
+
+    Private ReadOnly target As Object
+    Private ReadOnly pages As List(Of String)
+
+    Private Sub New(face As Type, target As Object, pages As List(Of String))
+        MyBase.New(face)
+        Me.target = target
+        Me.pages = pages
+    End Sub
+
+    ''' <summary>Puts a recorder before the browser's engine; returns the list of addresses.</summary>
+    Friend Shared Function Watch(browser As WebBrowser) As List(Of String)
+        Dim host = GetType(WebBrowserBase).GetField("webHost", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim pages As New List(Of String)
+        host.SetValue(browser, New NavigationRecorder(host.FieldType, host.GetValue(browser), pages).GetTransparentProxy())
+        Return pages
+    End Function
+
+    Public Overrides Function Invoke(msg As IMessage) As IMessage
+        Dim c = CType(msg, IMethodCallMessage)
+        If c.MethodName = "Go" Then pages.Add(CStr(c.Args(0)))
+        Dim result = c.MethodBase.Invoke(target, c.Args)
+        If c.MethodName = "get_Navigation" Then
+            result = New NavigationRecorder(CType(c.MethodBase, MethodInfo).ReturnType, result, pages).GetTransparentProxy()
+        End If
+        Return New ReturnMessage(result, c.Args, c.ArgCount, c.LogicalCallContext, c)
+    End Function
+
+End Class
