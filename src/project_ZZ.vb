@@ -52,8 +52,8 @@ Public Class project_ZZ
         uc6 = c6.Text
         uc7 = c7.Text
         uc8 = c8.Text
-        uc9 = c23.Text
-        uc10 = c24.Text
+        uc9 = c9.Text
+        uc10 = c10.Text
         uc11 = c11.Text
         uc12 = c12.Text
         uc13 = c13.Text
@@ -66,8 +66,8 @@ Public Class project_ZZ
         uc20 = c20.Text
         uc21 = c21.Text
         uc22 = c22.Text
-        uc23 = c28.Text
-        uc24 = c29.Text
+        uc23 = c23.Text
+        uc24 = c24.Text
         uc25 = c25.Text
         uc26 = c26.Text
         uc27 = c27.Text
