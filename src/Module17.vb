@@ -158,7 +158,7 @@ Module Module17
                 ' this test. This row ends the read.
                 If a1 = "- Per. of shares (as a % of the total sh. of prom. and promoter group)" And nn = "001" Then
 
-                    If Val(a2) > 0 Then project_Y_Edit.cb30.Text = "Yes" Else : project_Y_Edit.cb30.Text = "No"
+                    If Val(a2) > 0 Then project_Y_Edit.cb30.Text = "Yes" Else project_Y_Edit.cb30.Text = "No"
 
                     Exit Sub
 

@@ -203,25 +203,25 @@ Public Class Value_Momentum
         ' Val returns 0 for blank or non-numeric text, and Double division by zero gives Infinity
         ' or NaN rather than an exception. Any comparison with NaN is False, so the point is lost.
         ' Example: CMP 100, ucb6 5 gives P/E 20, which passes only if ucb23 is above 20.
-        If Val(ucb1) / Val(ucb6) < Val(ucb23) Then count = count + 1 : i = i + "True" & lf & lf : Else : i = i + "False" & lf & lf
+        If Val(ucb1) / Val(ucb6) < Val(ucb23) Then count = count + 1 : i = i + "True" & lf & lf Else i = i + "False" & lf & lf
         ' PEG is the same P/E divided by ucb6x: P/E 20 with ucb6x 10 gives 2, compared against
         ' ucb72.
-        If Val(ucb1) / Val(ucb6) / Val(ucb6x) < Val(ucb72) Then count = count + 1 : j = j + "True" & lf & lf : Else : j = j + "False" & lf & lf
+        If Val(ucb1) / Val(ucb6) / Val(ucb6x) < Val(ucb72) Then count = count + 1 : j = j + "True" & lf & lf Else j = j + "False" & lf & lf
         Dim EV As Double
         ' Example: 100 * 1000 + 500 + 200 - 300 = 100400.
         EV = Val(ucb1) * Val(ucb10) + Val(ucb8) + Val(ucb8x) - Val(ucb7)
         ' ucb13 is applied as a percentage of ucb21. Example: 50000 * 20 / 100 = 10000, so EV
         ' 100400 gives 10.04 and earns no point. The test is strict, so a ratio of exactly 10 also
         ' fails.
-        If EV / (Val(ucb21) * Val(ucb13) / 100) < 10 Then count = count + 1 : k = k + "True" & lf & lf : Else : k = k + "False" & lf & lf
+        If EV / (Val(ucb21) * Val(ucb13) / 100) < 10 Then count = count + 1 : k = k + "True" & lf & lf Else k = k + "False" & lf & lf
         ' Exact, case-sensitive text match; "UP" or "up" scores nothing.
-        If ut4 = "Up" Then count = count + 1 : l = l + "True" & lf & lf : Else : l = l + "False" & lf & lf
+        If ut4 = "Up" Then count = count + 1 : l = l + "True" & lf & lf Else l = l + "False" & lf & lf
         ' Inclusive limit: with ucb1x 200 the limit is 150, and a CMP of exactly 150 passes.
-        If Val(ucb1) <= 0.75 * Val(ucb1x) Then count = count + 1 : m = m + "True" & lf & lf : Else : m = m + "False" & lf & lf
+        If Val(ucb1) <= 0.75 * Val(ucb1x) Then count = count + 1 : m = m + "True" & lf & lf Else m = m + "False" & lf & lf
 
         ' Only a full score of 5 gives BUY; 4 or fewer is reported as not a value-plus-momentum
         ' stock.
-        If count = 5 Then a1 = "Total Points out of 5 = " + count.ToString + "  (Value + Momentum) Stock : BUY" & lf : Else : a1 = "Total Points out of 5 = " + count.ToString + "  Not A (Value + Momentum) Stock." & lf
+        If count = 5 Then a1 = "Total Points out of 5 = " + count.ToString + "  (Value + Momentum) Stock : BUY" & lf Else a1 = "Total Points out of 5 = " + count.ToString + "  Not A (Value + Momentum) Stock." & lf
         ' The separator in a is placed both before and after the criteria lines.
         zzz = zzz + a + i + j + k + l + m + a + a1
         Dim n As String = "Note :" & lf & lf

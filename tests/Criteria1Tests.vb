@@ -50,6 +50,10 @@ Public Class Criteria1Tests
         Assert.Contains("CMP < = 0.75 * 52_Week_High:      True", report)
         Assert.Contains("Stock in Uptrend:      False", report)
         Assert.Contains("Total Points out of 5 = 1  Not A (Value + Momentum) Stock.", report)
+        PickEqu(132, "100", 130, "100", 112, "1000000000", 42, "Up", 29, "100000")
+        report = Press(New Value_Momentum)(0)
+        Assert.DoesNotContain("False", report)
+        Assert.Contains("Total Points out of 5 = 5  (Value + Momentum) Stock : BUY", report)
     End Sub
 
     <Fact>
