@@ -16,12 +16,13 @@ Public Class Criteria23Tests
 
     <Fact>
     Public Sub TurnAroundScoresPickedFile()
+        ' Analysts rate it Buy; the stock is not in an uptrend.
         PickEqu(28, "Buy", 41, "No")
         Dim f As New Turn_Around
         Dim r = Report(f, f.Button2)
         Assert.Contains("Buy Rating by 3 Analysist:      True", r)
         Assert.Contains("Stock in Uptrend:      False", r)
-        Assert.Contains("Not A Turn Around Stock.", r)
+        Assert.Contains("Total Points out of 6 = 5  Not A Turn Around Stock.", r)
     End Sub
 
     <Fact>
@@ -32,7 +33,7 @@ Public Class Criteria23Tests
         Dim r = Report(f, f.Button2)
         Assert.Contains("CMP Lies within 15 % of 52 W High.:      True", r)
         Assert.Contains("Volume > = 1.5 * Ave. Volume:      False", r)
-        Assert.Contains("Not A New High Momentum Stock.", r)
+        Assert.Contains("Total Points out of 5 = 1  Not A New High Momentum Stock.", r)
     End Sub
 
     <Fact>
@@ -43,17 +44,18 @@ Public Class Criteria23Tests
         Dim r = Report(f, f.Button2)
         Assert.Contains("Consensus Buy Rating by 3 Analysists:      True", r)
         Assert.Contains("P/E > = 1.5 * P/E_Sector:      False", r)
-        Assert.Contains("Not A  S & P Growth Stock.", r)
+        Assert.Contains("Total Points out of 4 = 1  Not A  S & P Growth Stock.", r)
     End Sub
 
     <Fact>
     Public Sub RapidGrowthScoresPickedFile()
+        ' Sales grow 20 % a year; EPS grows 10 %, slower than sales.
         PickEqu(76, "20", 66, "10")
         Dim f As New Rapid_Growth
         Dim r = Report(f, f.Button2)
         Assert.Contains(" Sales_G_Y/Y > 15:      True", r)
         Assert.Contains(" EPS_G_Y/Y > =  Sales_G_Y/Y:      False", r)
-        Assert.Contains("It is not a Rapidly Growing Stock.", r)
+        Assert.Contains("Total Points out of 7 = 5  It is not a Rapidly Growing Stock.", r)
     End Sub
 
     <Fact>
@@ -87,17 +89,18 @@ Public Class Criteria23Tests
         Dim r = Report(f, f.Button2)
         Assert.Contains("Net Cash / Mkt Cap > = 20 %:      True", r)
         Assert.Contains("D/E <= 0.1:      False", r)
-        Assert.Contains("Cash Selection Criteria Not Satisfied.", r)
+        Assert.Contains("Total Points out of 6 = 3  Cash Selection Criteria Not Satisfied.", r)
     End Sub
 
     <Fact>
     Public Sub StrongScoresPickedFile()
+        ' CR 2.5 holds; ROE 20 fails.
         PickEqu(85, "2.5", 109, "20")
         Dim f As New Strong
         Dim r = Report(f, f.Button2)
         Assert.Contains("CR > = 2:      True", r)
         Assert.Contains("ROE > = 25:      False", r)
-        Assert.Contains("Not A  Strong Value Stock.", r)
+        Assert.Contains("Total Points out of 8 = 5  Not A  Strong Value Stock.", r)
     End Sub
 
     <Fact>
@@ -108,7 +111,7 @@ Public Class Criteria23Tests
         Dim r = Report(f, f.Button2)
         Assert.Contains(" P/BV < = 0.75 * P/BV_Sector:      True", r)
         Assert.Contains("P/E < = 0.75 * P/E_Sector:      False", r)
-        Assert.Contains("Not A  S & P Value Stock.", r)
+        Assert.Contains("Total Points out of 4 = 3  Not A  S & P Value Stock.", r)
     End Sub
 
     <Fact>
@@ -119,7 +122,7 @@ Public Class Criteria23Tests
         Dim r = Report(f, f.Button2)
         Assert.Contains(" Cash Per Share  > = 1.25 * CMP:      True", r)
         Assert.Contains(" D/E < = 1.0:      False", r)
-        Assert.Contains("Company is not a Take Over Target.", r)
+        Assert.Contains("Total Points out of 4 = 3  Company is not a Take Over Target.", r)
     End Sub
 
     <Fact>
@@ -130,38 +133,40 @@ Public Class Criteria23Tests
         Dim r = Report(f, f.Button2)
         Assert.Contains(" D/E < = 0.6:      True", r)
         Assert.Contains(" No Loss in Last 5 Year:      False", r)
-        Assert.Contains("Total Points out of 32 = ", r)
+        Assert.Contains("Total Points out of 32 = 15  Rating : Poor - Avoid.", r)
     End Sub
 
     <Fact>
     Public Sub BluechipScoresPickedFile()
+        ' IC 6 holds; no dividend fails.
         PickEqu(88, "6", 90, "0")
         Dim f As New Bluechip
         Dim r = Report(f, f.Button2)
         Assert.Contains(" IC > = 5:      True", r)
         Assert.Contains(" DIV > 0:      False", r)
-        Assert.Contains("Total Points out of 15 = ", r)
+        Assert.Contains("Total Points out of 15 = 8  It is Not a Blue Chip Stock.", r)
     End Sub
 
     <Fact>
     Public Sub MoatScoresPickedFileWithItsEpsFactor()
-        ' CAGR EPS 12 beats the sector's 10 but not 1.3 times it.
+        ' P/FCF 15 holds; CAGR EPS 12 beats the sector's 10 but not 1.3 times it.
         PickEqu(9, "15", 53, "12", 120, "10")
         Dim f As New Moat
         Dim r = Report(f, f.Button2)
         Assert.Contains(" P/FCF > 0:      True", r)
         Assert.Contains(" CAGR_EPS_5_Year > = 1.3 * CAGR_EPS_Sector_5_year:      False", r)
-        Assert.Contains("Company is Not Having Moat.", r)
+        Assert.Contains("Total Points out of 7 = 5  Company is Not Having Moat.", r)
     End Sub
 
     <Fact>
     Public Sub UnLovedScoresPickedFile()
+        ' Book value grows 4 % a year; a rising ROE (3 %) fails the un-loved rule.
         PickEqu(116, "4", 103, "3")
         Dim f As New Un_Loved
         Dim r = Report(f, f.Button2)
         Assert.Contains(" CAGR_BV_5_Year > 0:      True", r)
         Assert.Contains(" ROE_G_Y/Y < 0:      False", r)
-        Assert.Contains("It is Not a Sound but Un-Loved Stock.", r)
+        Assert.Contains("Total Points out of 10 = 8  It is Not a Sound but Un-Loved Stock.", r)
     End Sub
 
     <Fact>
@@ -173,6 +178,89 @@ Public Class Criteria23Tests
         Assert.Contains(" P/BV < = 0.8:      True", r)
         Assert.Contains(" ROE > = 10:      False", r)
         Assert.Contains("Total Points out of 5 = 4  Not a Bargain Value Stock.", r)
+    End Sub
+
+    <Fact>
+    Public Sub NeffScoresSample()
+        UseSample()
+        Dim f As New NEFF
+        Dim r = Report(f, f.Button2)
+        Assert.Contains("CAGR_EPS_5_Year > 0:      True", r)
+        Assert.Contains("P/ E < = 10:      False", r)
+        Assert.Contains("Total Points out of 6 = 3  Not A John Neff Growth Stock.", r)
+    End Sub
+
+    <Fact>
+    Public Sub WalterScoresSample()
+        UseSample()
+        Dim f As New Walter
+        Dim r = Report(f, f.Button2)
+        Assert.Contains("CMP should lie between 52 W & All time High/Low (5 Year):      True", r)
+        Assert.Contains("P/BV < = 1.0:      False", r)
+        Assert.Contains("Total Points out of 5 = 4  Not A Walter Schloss Value Stock.", r)
+    End Sub
+
+    <Fact>
+    Public Sub GrahamScoresSample()
+        UseSample()
+        Dim f As New Graham
+        Dim r = Report(f, f.Button2)
+        Assert.Contains(" WC > = Debt + Contingent Liabilities:      True", r)
+        Assert.Contains(" P/E * P/BV < = 22:      False", r)
+        Assert.Contains("Total Points out of 8 = 4  It is not a Garaham Type Value Stock.", r)
+    End Sub
+
+    <Fact>
+    Public Sub CashFlowScoresSample()
+        UseSample()
+        Dim f As New cf
+        Dim r = Report(f, f.Button2)
+        Assert.Contains(" Cash_Flow From Operation > 0:      True", r)
+        Assert.Contains(" CAGR_EPS_5_Year > = 12:      False", r)
+        Assert.Contains("Total Points out of 10 = 6  Selection Criteria Not Satisfied.", r)
+    End Sub
+
+    <Fact>
+    Public Sub BuffetScoresSample()
+        ' The sample meets all six rules.
+        UseSample()
+        Dim f As New Buffet
+        Dim r = Report(f, f.Button2)
+        Assert.Contains(" Debt < = 5 * Net Profit:      True", r)
+        Assert.Contains("Total Points out of 6 = 6  This is A Buffet Stock : BUY", r)
+    End Sub
+
+    <Fact>
+    Public Sub ReasonScoresSample()
+        ' The sample meets none of the four rules.
+        UseSample()
+        Dim f As New reason
+        Dim r = Report(f, f.Button2)
+        Assert.Contains(" PEG < = 1.0:      False", r)
+        Assert.Contains("Total Points out of 4 = 0  Not a Bargain Value Stock.", r)
+    End Sub
+
+    <Fact>
+    Public Sub InflationScoresSample()
+        UseSample()
+        Dim f As New Inflation
+        Dim r = Report(f, f.Button2)
+        Assert.Contains(" Ave_3_Year_NPM > = 5 %:      True", r)
+        Assert.Contains(" (Price to Sale Ratio) PSR < = 0.75:      False", r)
+        Assert.Contains("Total Points out of 5 = 3  Criteria is Not Satified.", r)
+    End Sub
+
+    <Fact>
+    Public Sub SellMeScoresPickedFileWithItsRatioAndQuarterlyFiles()
+        ' Beta 0.3 is a sell signal; the sample's ratio file gives 34.51 working-capital days and
+        ' its quarterly file no rise in shares.
+        PickEqu(6, "0.3")
+        Dim f As New Sell_Me
+        Dim r = Report(f, f.Button2)
+        Assert.Contains("Beta < 0.5:      TRUE : SELL", r)
+        Assert.Contains("WC Days > = 170 Days:      FALSE : HOLD", r)
+        Assert.Contains("Dilution of Stock:      FALSE : HOLD", r)
+        Assert.Contains("Total SELL Points out of 35 = 6  :  % SELL  = 17.14", r)
     End Sub
 
 End Class
