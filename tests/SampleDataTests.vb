@@ -17,7 +17,11 @@ Public Class SampleDataTests
         save_work_edit()
         Assert.Equal(loaded, File.ReadAllText(file_name))
         Assert.Equal(138, loaded.Split(","c).Length)
-        page1.Close()
+        ' Disposes the five pages, as their EXIT does, so the next test gets new ones.
+        With AppForms
+            .project_edit = Nothing : .project_X_edit = Nothing : .project_Y_Edit = Nothing
+            .project_Z_edit = Nothing : .project_ZZ_edit = Nothing
+        End With
     End Sub
 
 End Class
