@@ -157,7 +157,8 @@ Public Class EquityDataFileTests
                                      "Shares in issue (lakhs),10000,10000,10000,10000,10000",
                                      "Earning Per Share (Rs),20,16,14,12,10")
         Dim ra As String = Statement(folder, "ra.csv", "Operating Profit Margin(%),18,17,16,15,14")
-        PickEqu(13, pl, 15, ra)
+        Dim qr As String = Statement(folder, "qr.csv", "- Per. of shares (as a % of the total sh. of prom. and promoter group),12,0,0,0,0")
+        PickEqu(13, pl, 15, ra, 16, qr)
         AppForms.project_edit.Show()
         ' GOTO NEXT parses, opens page 2, whose BACK shows page 1 again.
         Dim steps As New Dictionary(Of Type, String()) From {{GetType(project_X_edit), {"OK"}}}
@@ -169,6 +170,7 @@ Public Class EquityDataFileTests
         Assert.Equal("100", AppForms.project_Y_Edit.cb10.Text)
         Assert.Equal("18", AppForms.project_Y_Edit.cb21.Text)
         Assert.Equal("17", AppForms.project_Y_Edit.cb21x.Text)
+        Assert.Equal("Yes", AppForms.project_Y_Edit.cb30.Text)
     End Sub
 
     <Fact>
@@ -206,16 +208,19 @@ Public Class EquityDataFileTests
         page1.pl.Text = pl : page1.ra.Text = ra
         Dim view As String = Modal(Sub() page1.printy.PerformClick())(0)
         Assert.Contains("Return of Stock in Last one Year in %:      12.5" & vbCrLf, view)
-        ' HELP on page 2, VIEW on pages 3 and 4, SAVE and BACK on page 5, which shows page 4 again.
+        ' HELP on page 2, VIEW on pages 3 to 5, SAVE and BACK on page 5, which shows page 4 again.
         Dim steps As New Dictionary(Of Type, String()) From {
             {GetType(project_X), {"Button16", "Button11"}}, {GetType(project_Y), {"printy", "Button11"}},
-            {GetType(project_Z), {"printy", "Button11"}}, {GetType(project_ZZ), {"Button1", "OK"}}}
+            {GetType(project_Z), {"printy", "Button11"}}, {GetType(project_ZZ), {"printy", "Button1", "OK"}}}
         Dim backs As New List(Of Form)
         Dim shown = Modal(Sub() page1.Button11.PerformClick(), Walker(steps, backs))
         Assert.Equal(Help(2), shown(0))
         Assert.Contains("Operating Margin (OPM) Last Year in %:      17" & vbCrLf, shown(1))
         Assert.Contains("Lowest Sales Growth in Last 5 Year in %:      5.26" & vbCrLf, shown(2))
-        Assert.Equal({"Your Work is Saved : Back to 4th Page."}, shown.Skip(3).ToArray())
+        ' Page 5's VIEW prints each figure beside its own label.
+        Assert.Contains("Book Value per Share:      " & AppForms.project_ZZ.bva.Text & vbCrLf, shown(3))
+        Assert.Contains("P / E of Sector or Industry:      " & AppForms.project_ZZ.cb23.Text & vbCrLf, shown(3))
+        Assert.Equal({"Your Work is Saved : Back to 4th Page."}, shown.Skip(4).ToArray())
         Assert.Equal({CType(AppForms.project_Z, Form)}, backs.ToArray())
         Dim saved As String() = Fields(file_name)
         Assert.Equal(138, saved.Length)
