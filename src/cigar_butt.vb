@@ -188,7 +188,7 @@ n2:
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
 
-            ' Columns 93, 113, 114 and 52 fill the boxes in order, so the file's column order
+            ' Columns 92, 113, 114 and 52 fill the boxes in order, so the file's column order
             ' fixes which figure each box shows.
             g1.Text = ucb48
             g2.Text = ucb8
