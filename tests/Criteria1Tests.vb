@@ -5,13 +5,6 @@
 Public Class Criteria1Tests
 
     ''' <summary>Shows the screen, presses Button2 and returns what it opened, in order.</summary>
-    Private Function Press(f As Form) As List(Of String)
-        f.Show()
-        Dim shown = Modal(Sub() CType(f.Controls("Button2"), Button).PerformClick())
-        f.Close()
-        Return shown
-    End Function
-
     <Fact>
     Public Sub CanSlimScoresTheSample()
         UseSample()

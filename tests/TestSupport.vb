@@ -51,6 +51,14 @@ Friend Module TestSupport
         Return file_name
     End Function
 
+    ''' <summary>Opens the form (its Load runs), presses its Button2 and closes it: what Modal read.</summary>
+    Friend Function Press(f As Form) As List(Of String)
+        f.Show()
+        Dim shown = Modal(Sub() CType(f.Controls("Button2"), Button).PerformClick())
+        f.Close()
+        Return shown
+    End Function
+
     ''' <summary>
     ''' Runs the action; every window it opens is read and closed, a message box before the window
     ''' beneath it. Returns their texts in order: a report window's tb1.Text, a message box's
