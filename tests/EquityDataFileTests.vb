@@ -17,16 +17,6 @@ Public Class EquityDataFileTests
         ClosePages()
     End Sub
 
-    Private Shared Function Fields(equ As String) As String()
-        Return File.ReadAllText(equ).Trim().Split(","c)
-    End Function
-
-    Private Shared Function NewFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
     ''' <summary>A statement CSV of the given rows (label, latest year, ... oldest year).</summary>
     Private Shared Function Statement(folder As String, name As String, ParamArray rows As String()) As String
         Dim file_path As String = Path.Combine(folder, name)

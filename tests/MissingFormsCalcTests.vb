@@ -65,8 +65,7 @@ Public Class MissingFormsCalcTests
 
     <Fact>
     Public Sub FileMenuCopiesThenDeletesAnEqu()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(folder)
+        Dim folder As String = NewFolder()
         ' What the two pick buttons set from their dialogs.
         Source = Path.Combine(folder, "picked.equ")
         Destination = Path.Combine(folder, "copy.equ")

@@ -40,15 +40,25 @@ Friend Module TestSupport
     ''' </summary>
     Friend Function PickEqu(ParamArray changes As Object()) As String
         UseSample()
-        Dim fields As String() = File.ReadAllText(Path.Combine(Dir, "Reliance.equ")).Trim().Split(","c)
+        Dim fields As String() = TestSupport.Fields(Path.Combine(Dir, "Reliance.equ"))
         For k As Integer = 0 To changes.Length - 2 Step 2
             fields(CInt(changes(k))) = CStr(changes(k + 1))
         Next
-        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(folder)
-        file_name = Path.Combine(folder, "picked.equ")
+        file_name = Path.Combine(NewFolder(), "picked.equ")
         File.WriteAllText(file_name, String.Join(",", fields))
         Return file_name
+    End Function
+
+    ''' <summary>The fields of an .equ file.</summary>
+    Friend Function Fields(equ As String) As String()
+        Return File.ReadAllText(equ).Trim().Split(","c)
+    End Function
+
+    ''' <summary>A new empty temporary folder.</summary>
+    Friend Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        Return folder
     End Function
 
     ''' <summary>Opens the form (its Load runs), presses its Button2 and closes it: what Modal read.</summary>
