@@ -65,6 +65,7 @@ Public Class project
         ' This form stays hidden after project_X returns. Nothing in this handler shows it again.
         Me.Visible = False
         project_X.ShowDialog()
+        Me.Enabled = True
 
     End Sub
 

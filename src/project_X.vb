@@ -142,6 +142,7 @@ Public Class project_X
         ' ShowDialog blocks until the next page closes, and this page stays hidden afterwards.
         Me.Visible = False
         project_Y.ShowDialog()
+        Me.Enabled = True
 
     End Sub
 

@@ -132,6 +132,7 @@ Public Class project_X_edit
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         Me.Visible = False
         project_Y_Edit.ShowDialog()
+        Me.Enabled = True
     End Sub
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click

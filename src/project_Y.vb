@@ -139,6 +139,7 @@ Public Class project_Y
         Me.Visible = False
         ' ShowDialog blocks until project_Z closes, and this form stays hidden after that.
         project_Z.ShowDialog()
+        Me.Enabled = True
     End Sub
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click

@@ -135,6 +135,7 @@ Public Class project_Y_Edit
 
         ' ShowDialog blocks here until the next page closes, and this form stays hidden meanwhile.
         project_Z_edit.ShowDialog()
+        Me.Enabled = True
 
     End Sub
 

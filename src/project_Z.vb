@@ -154,6 +154,7 @@ Public Class project_Z
         ' ShowDialog blocks this handler until project_ZZ closes, and nothing here makes this form
         ' visible again.
         project_ZZ.ShowDialog()
+        Me.Enabled = True
     End Sub
 
     Private Sub Button16_Click(sender As System.Object, e As System.EventArgs) Handles Button16.Click

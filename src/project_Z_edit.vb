@@ -154,6 +154,7 @@ Public Class project_Z_edit
         Me.Visible = False
         ' ShowDialog blocks here until the next page closes, while this page stays hidden.
         project_ZZ_edit.ShowDialog()
+        Me.Enabled = True
     End Sub
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click

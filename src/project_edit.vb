@@ -244,6 +244,8 @@ Public Class project_edit
         Me.Visible = False
         ' ShowDialog blocks until project_X_edit closes. Nothing after it runs until then.
         project_X_edit.ShowDialog()
+        ' Mono leaves this hidden page disabled when the dialog closes, so BACK would show it dead.
+        Me.Enabled = True
 
     End Sub
     ''' <summary>

@@ -50,8 +50,8 @@ Public Class EquityDataFileTests
 
     ''' <summary>
     ''' For Modal: presses the buttons given for a page's type once it is idle. A page shown again
-    ''' (BACK from the next page) is added to backs and hidden: Mono leaves a modal page that hid
-    ''' itself to open the next one disabled when that one closes, so only hiding ends its loop.
+    ''' (BACK from the next page) is added to backs if it is enabled and presses its own BACK; one
+    ''' left disabled is only hidden, which ends its loop, and is not added.
     ''' </summary>
     Private Shared Function Walker(steps As Dictionary(Of Type, String()), backs As List(Of Form)) As Func(Of Form, Boolean)
         Dim busy As New List(Of Form)
@@ -67,8 +67,10 @@ Public Class EquityDataFileTests
                                          Next
                                          busy.Remove(p)
                                      End Sub)
-                   Else
+                   ElseIf p.Enabled Then
                        backs.Add(p)
+                       Btn(p, "OK").PerformClick()
+                   Else
                        p.Hide()
                    End If
                    Return True
@@ -98,15 +100,18 @@ Public Class EquityDataFileTests
             End While
         End Using
         AppForms.project_Y_Edit.cb18.Text = ""
-        ' HELP and GOTO NEXT on pages 2 to 4, HELP and BACK on page 5, which shows page 4 again.
+        ' HELP and GOTO NEXT on pages 2 to 4, HELP and BACK on page 5, then BACK on pages 4 to 2.
         Dim steps As New Dictionary(Of Type, String()) From {
             {GetType(project_X_edit), {"Button16", "Button11"}}, {GetType(project_Y_Edit), {"Button16", "Button11"}},
             {GetType(project_Z_edit), {"Button16", "Button11"}}, {GetType(project_ZZ_edit), {"Button16", "OK"}}}
         Dim backs As New List(Of Form)
         Dim shown = Modal(Sub() page1.Button11.PerformClick(), Walker(steps, backs))
         Assert.Equal({Help(2), Help(3), Help(4), Help(5)}, shown.ToArray())
-        Assert.Equal({CType(AppForms.project_Z_edit, Form)}, backs.ToArray())
+        Assert.Equal({AppForms.project_Z_edit, AppForms.project_Y_Edit, CType(AppForms.project_X_edit, Form)}, backs.ToArray())
         Assert.Equal(equity, AppForms.project_Y_Edit.cb18.Text)
+        Assert.True(page1.Visible AndAlso page1.Enabled)
+        page1.OK.PerformClick()
+        Assert.True(page1.IsDisposed)
     End Sub
 
     <Fact>
@@ -198,7 +203,7 @@ Public Class EquityDataFileTests
         page1.pl.Text = pl : page1.ra.Text = ra
         Dim view As String = Modal(Sub() page1.printy.PerformClick())(0)
         Assert.Contains("Return of Stock in Last one Year in %:      12.5" & vbCrLf, view)
-        ' HELP on page 2, VIEW on pages 3 to 5, SAVE and BACK on page 5, which shows page 4 again.
+        ' HELP on page 2, VIEW on pages 3 to 5, SAVE and BACK on page 5, then BACK on pages 4 to 2.
         Dim steps As New Dictionary(Of Type, String()) From {
             {GetType(project_X), {"Button16", "Button11"}}, {GetType(project_Y), {"printy", "Button11"}},
             {GetType(project_Z), {"printy", "Button11"}}, {GetType(project_ZZ), {"printy", "Button1", "OK"}}}
@@ -211,7 +216,10 @@ Public Class EquityDataFileTests
         Assert.Contains("Book Value per Share:      " & AppForms.project_ZZ.bva.Text & vbCrLf, shown(3))
         Assert.Contains("P / E of Sector or Industry:      " & AppForms.project_ZZ.cb23.Text & vbCrLf, shown(3))
         Assert.Equal({"Your Work is Saved : Back to 4th Page."}, shown.Skip(4).ToArray())
-        Assert.Equal({CType(AppForms.project_Z, Form)}, backs.ToArray())
+        Assert.Equal({AppForms.project_Z, AppForms.project_Y, CType(AppForms.project_X, Form)}, backs.ToArray())
+        Assert.True(page1.Visible AndAlso page1.Enabled)
+        page1.OK.PerformClick()
+        Assert.True(page1.IsDisposed)
         Dim saved As String() = Fields(file_name)
         Assert.Equal(138, saved.Length)
         Assert.Equal({"New Co", "12.5", pl, ra}, {saved(0), saved(11), saved(13), saved(15)})
