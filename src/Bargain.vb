@@ -22,6 +22,7 @@ Public Class Bargain
 
         ' Each row overwrites the same fields, so only the last row in the file is kept. An empty
         ' file leaves every field as it was before this form loaded.
+        Try
         Do Until myreader.EndOfData 'data file is read till end
 
             ' Each row needs at least 138 fields (indexes 0 to 137), or the reads below throw
@@ -169,9 +170,11 @@ Public Class Bargain
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
         Loop
-        ' Closing here releases the input file once the last row is read.
+        Finally
+        ' Closing here releases the input file once reading ends, even if a row fails to read.
         myreader.Close()
         myreader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -207,7 +210,7 @@ Public Class Bargain
         ' Val gives 0 for blank or non-numeric text, and "/" on Doubles never throws. A book value
         ' of 0 gives Infinity or NaN, which both fail the test. Example: CMP 40, book value 60
         ' gives 0.67, which passes.
-        If (Val(ucb1) / Val(ubva)) <= 0.8 Then y = y + 1 : sut = " P/BV < = 0.8:      True" & lf & lf Else sut = " P/BV < = 0.8:      False" & lf & lf
+        If (Val(ucb1) / Val(ubva)) > 0 AndAlso (Val(ucb1) / Val(ubva)) <= 0.8 Then y = y + 1 : sut = " P/BV < = 0.8:      True" & lf & lf Else sut = " P/BV < = 0.8:      False" & lf & lf
         ' Val reads only the leading number, so "12.5%" counts as 12.5.
         If (Val(ucb4)) >= 10 Then y = y + 1 : suc = " ROE > = 10:      True" & lf & lf Else suc = " ROE > = 10:      False" & lf & lf
         ' A blank or non-numeric D/E reads as 0 and passes this upper limit, while the same gap
