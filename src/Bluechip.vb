@@ -12,6 +12,7 @@ Public Class Bluechip
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         MyReader.Delimiters = New String() {","}
         Dim currentRow As String()
+        Try
         ' Every row overwrites the same fields, so only the last row of the file is kept. A row
         ' with fewer than 138 fields throws when its first missing field is read.
         While Not MyReader.EndOfData
@@ -173,8 +174,10 @@ Public Class Bluechip
 
 
         End While
-        MyReader.Close()
-        MyReader.Dispose()
+        Finally
+            MyReader.Close()
+            MyReader.Dispose()
+        End Try
 
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -321,7 +324,7 @@ Public Class Bluechip
         ' Val returns 0 for a blank or non-numeric field and reads only the leading number, so
         ' "1,234" becomes 1. A zero ucb6 makes P/E positive infinity for a positive price, which
         ' fails this test; 0/0 gives NaN, and every comparison with NaN is False.
-        If (Val(ucb1) / Val(ucb6)) <= Val(ucb23) Then
+        If Val(ucb6) > 0 AndAlso (Val(ucb1) / Val(ucb6)) <= Val(ucb23) Then
             total_point = total_point + 1
             aa2 = " P/E < = P/E_Sector:" & "      " & "True" & lf & lf
         Else
@@ -331,7 +334,7 @@ Public Class Bluechip
         ' PEG is P/E divided by ucb6x. For example, price 300 and ucb6 20 give P/E 15; with ucb6x
         ' 12 the PEG is 1.25, which passes. A zero ucb6x makes the result infinite or NaN, so the
         ' test fails.
-        If ((Val(ucb1) / Val(ucb6)) / Val(ucb6x)) <= 1.5 Then
+        If Val(ucb6) > 0 AndAlso Val(ucb6x) > 0 AndAlso ((Val(ucb1) / Val(ucb6)) / Val(ucb6x)) <= 1.5 Then
             total_point = total_point + 1
             aa3 = " PEG < = 1.5:" & "      " & "True" & lf & lf
         Else
