@@ -15,6 +15,7 @@ Public Class Buffet
 
         ' file_name must already hold a readable path when the form loads.
         csvFile = My.Computer.FileSystem.OpenTextFieldParser(Module1.file_name)
+        Try
         csvFile.Delimiters = New String() {","}
 
         ' Every row overwrites the same fields, so only the last row of the file is kept. Each row
@@ -163,8 +164,10 @@ Public Class Buffet
             uxp3 = fieldArray(136)
             uxp4 = fieldArray(137)
         Loop
+        Finally
         csvFile.Close()
         csvFile.Dispose()
+        End Try
 
     End Sub
 
