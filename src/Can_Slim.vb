@@ -9,6 +9,7 @@ Public Class Can_Slim
     Private Sub Can_Slim_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Refresh()
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         Dim tempRow As String()
         ' Every row overwrites the same fields, so only the last row of the file is kept. An empty
@@ -159,8 +160,10 @@ Public Class Can_Slim
             uxp3 = tempRow(136)
             uxp4 = tempRow(137)
         Loop
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
