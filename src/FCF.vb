@@ -253,8 +253,8 @@ Public Class FCF
             zzz = "FCF Calc. not Possible, as FCF is < = 0.0"
             Exit Sub
         End If
-        ' Rounded to two places before display and before the ratio below.
-        fcfValue = Math.Round(fcfValue, 2)
+        ' Rounded to two places, unless that would give zero, before display and before the ratio below.
+        If Math.Round(fcfValue, 2) > 0.0 Then fcfValue = Math.Round(fcfValue, 2)
         ' The ratio uses the rounded value, so it matches the printed figure. A price of 500 over
         ' an FCF of 50 gives 10.
         pvfcf = Val(iv) / fcfValue
