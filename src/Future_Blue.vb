@@ -22,6 +22,7 @@ Public Class Future_Blue
         MyReader.Delimiters = New String() {","}
         ' Every row is read and each field overwrites the one before, so only the last row's
         ' values remain. An empty file leaves the fields as they were.
+        Try
         While Not MyReader.EndOfData
             ' Each row needs at least 138 fields (indexes 0 to 137). A shorter row throws when an
             ' index past its end is read.
@@ -165,8 +166,10 @@ Public Class Future_Blue
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
