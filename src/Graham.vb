@@ -16,6 +16,7 @@ Public Class Graham
         '====================================================================================================================================================================
         Dim objReader As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         objReader.Delimiters = New String() {","}
+        Try
 
         ' Each row overwrites every field, so only the last row's values are kept. An empty file
         ' leaves all fields as they were.
@@ -183,8 +184,10 @@ Public Class Graham
 
             uxp4 = fields(137)
         Loop
+        Finally
         objReader.Close()
         objReader.Dispose()
+        End Try
         '==================================================================================================================================================================
     End Sub
 
@@ -240,7 +243,7 @@ Public Class Graham
         ' Val returns 0 for non-numeric text and stops at the first comma, so "1,200" reads as 1.
         ' A zero ucb6 makes the ratio Infinity, or NaN when ucb1 is also zero, and both compare
         ' False here.
-        If (Val(ucb1) / Val(ucb6)) <= 15 Then
+        If Val(ucb6) > 0 And (Val(ucb1) / Val(ucb6)) <= 15 Then
             c1 = c1 + 1
             s2 = " P/ E < = 15:      True" & lf & lf
         Else
@@ -248,7 +251,7 @@ Public Class Graham
         End If
 
         ' The same zero rules apply to ubva as to ucb6 in the P/E test.
-        If (Val(ucb1) / Val(ubva)) <= 1.2 Then
+        If Val(ubva) > 0 And (Val(ucb1) / Val(ubva)) <= 1.2 Then
             c1 = c1 + 1
             s3 = " P/BV < = 1.2:      True" & lf & lf
         Else
