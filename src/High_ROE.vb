@@ -14,6 +14,7 @@ Public Class High_ROE
         ' OpenTextFieldParser throws if file_name does not name an existing, readable file, so it
         ' must be set before this form loads.
         Dim parser As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         parser.Delimiters = New String() {","}
 
         Dim csvData() As String
@@ -168,8 +169,10 @@ Public Class High_ROE
             uxp4 = csvData(137)
         End While
 
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
 
 
 
