@@ -14,6 +14,7 @@ Public Class Income_tax
         ' they hold only the last row, and an empty file leaves them unchanged.
         With My.Computer.FileSystem.OpenTextFieldParser(file_name)
             .Delimiters = New String() {","}
+            Try
             Do Until .EndOfData
                 ' Each row needs at least 138 fields, or the indexing below throws. A field's
                 ' position alone decides which variable it fills, so the column order must not
@@ -162,8 +163,10 @@ Public Class Income_tax
                 uxp3 = ar2(136)
                 uxp4 = ar2(137)
             Loop
+            Finally
             .Close()
             .Dispose()
+            End Try
         End With
     End Sub
 
@@ -208,7 +211,7 @@ Public Class Income_tax
         End If
 
         ' P/E < = 20
-        If Val(ucb1) / Val(ucb6) <= 20 Then
+        If Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= 20 Then
             co = co + 1
 
             xr = "P/E < = 20 :      True" & lf & lf
