@@ -22,6 +22,7 @@ Public Class Inflation
 
         ' Every row overwrites the same fields, so only the last row's values survive; an empty
         ' file leaves them as they were.
+        Try
         While Not MyReader.EndOfData
             ' Each row needs at least 138 fields, or reading currentRow(137) throws.
             currentRow = MyReader.ReadFields()
@@ -167,8 +168,10 @@ Public Class Inflation
             uxp4 = currentRow(137)
 
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
     End Sub
 
