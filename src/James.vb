@@ -10,6 +10,7 @@ Public Class James
         Me.Refresh()
 
         Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
 
         'Make sure to set delimiters before trying to read the file
         parser.Delimiters = New String() {","}
@@ -53,8 +54,10 @@ Public Class James
             ucb72 = currentRow(130) : ucb16 = currentRow(131) : ucb23 = currentRow(132) : ucb74 = currentRow(133)
             ucb75 = currentRow(134) : ucb76 = currentRow(135) : uxp3 = currentRow(136) : uxp4 = currentRow(137)
         End While
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
