@@ -20,6 +20,7 @@ Public Class Josephy
 
         Dim reader As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         reader.Delimiters = New String() {","}
+        Try
 
         While reader.EndOfData = False
 
@@ -172,8 +173,10 @@ Public Class Josephy
         End While
 
 
-        reader.Close()
-        reader.Dispose()
+        Finally
+            reader.Close()
+            reader.Dispose()
+        End Try
 
     End Sub
 
@@ -306,6 +309,7 @@ Public Class Josephy
         If uqr <> "" And System.IO.File.Exists(uqr) Then
             parser = My.Computer.FileSystem.OpenTextFieldParser(uqr)
             parser.Delimiters = delimiters
+            Try
 
             ' Every row read must have at least six fields, or the indexing below throws.
             While Not parser.EndOfData
@@ -340,8 +344,10 @@ Public Class Josephy
                 End If
             End While
 
-            parser.Close()
-            parser.Dispose()
+            Finally
+                parser.Close()
+                parser.Dispose()
+            End Try
         Else
             ' Scoring goes on without the dilution point, while the total is still shown out of
             ' 13.
