@@ -19,6 +19,7 @@ Public Class Martin
         Dim COMMA(0) As String
         COMMA(0) = ","
         csvReader.Delimiters = COMMA
+        Try
         While Not csvReader.EndOfData
             FIELDS1 = csvReader.ReadFields()
 
@@ -176,8 +177,10 @@ Public Class Martin
             uxp4 = FIELDS1(137)
 
         End While
+        Finally
         csvReader.Close()
         csvReader.Dispose()
+        End Try
 
     End Sub
 
