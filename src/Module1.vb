@@ -261,36 +261,44 @@ Module Module1
         ' record.
         sw = System.IO.File.CreateText(b & "equ")
         ' The position of each value is the file format. Anything splitting this line on commas
-        ' counts on this exact order, so new fields belong at the end. Values are written as typed
-        ' with no quoting. A comma inside any box would add a field and shift every later one.
-        sw.Write(ucbw & "," & ucbx & "," & ucby & "," & ucb61 & "," & ucbz & "," & ucb2 & "," & ucb3 & "," & ucb11 & "," & ucb1 & "," & _
-                 ucb29 & "," & ucb65 & "," & ucb66 & "," & _
-                 ubs & "," & upl & "," & ucf & "," & ura & "," & uqr & "," & _
-            up1bs & "," & up1pl & "," & up1cf & "," & up1ra & "," & up1qr & "," & _
-    up2bs & "," & up2pl & "," & up2cf & "," & up2ra & "," & up2qr & "," & _
-    ucb36x & "," & ucb68 & "," & ucb1x & "," & ucb1y & "," & uhp1 & "," & ulp1 & "," & _
- uhp2 & "," & ulp2 & "," & uhp3 & "," & ulp3 & "," & uhp4 & "," & ulp4 & "," & ut1 & "," & _
-    ut2 & "," & ut3 & "," & ut4 & "," & ut5 & "," & ut6 & "," & ut7 & "," & ut8 & "," & _
-    ut9 & "," & ucb60 & "," & ucb52 & "," & uxp1 & "," & uxp2 & "," & _
-    ucb10 & "," & ucb12 & "," & ucb13 & "," & ucb14 & "," & ucb15 & "," & ucb17 & "," & _
-    ucb18 & "," & ucb19 & "," & ucb20 & "," & ucb20x & "," & ucb20y & "," & ucb21 & "," & _
-    ucb21x & "," & ucb22 & "," & ucb6x & "," & ucb6y & "," & ucb36 & "," & ucb37 & "," & _
-    ucb38 & "," & ucb39 & "," & ucb30 & "," & ucb31 & "," & ucb32 & "," & ucb15x & "," & _
-    ucb13x & "," & ucb15y & "," & ucb33 & "," & ucb33x & "," &
-  ucb34 & "," & ucb35 & "," & ucb40 & "," & ucb41 & "," & ucb42 & "," & ucb43 & "," & _
-  ucb43x & "," & ucb58 & "," & ucb44 & "," & ucb46 & "," & ucb47 & "," & ucb57 & "," & _
-  ucb48 & "," & ucb50 & "," & ucb49 & "," & ucb51 & "," & ucb67 & "," & ucb30x & "," & _
-  ucb15z & "," & ucb20z & "," & ucb69 & "," & ucb70 & "," & ucb8y & "," & ucb53 & "," & _
-  ucb21y & "," & ucb59 & "," & ucb73 & "," & ucb62 & "," & ucb63 & "," & _
-   ucb4 & "," & ucb5 & "," & ucb6 & "," & ucb7 & "," & ucb8 & "," & ucb8x & "," & ucb9 & "," & _
-   ucb64 & "," & ubva & "," & uitr & "," & ucb24 & "," & ucb56 & "," & ucb26 & "," & _
-   ucb27 & "," & ucb28 & "," & ucb45 & "," & ucb71 & "," & ucb54 & "," & ucb55 & "," & _
-   ucb25 & "," & ucb40x & "," & ucb72 & "," & ucb16 & "," & ucb23 & "," & ucb74 & "," & _
-    ucb75 & "," & ucb76 & "," & uxp3 & "," & uxp4)
+        ' counts on this exact order, so new fields belong at the end. A value holding a comma or a
+        ' double quote is enclosed in quotes, with any quote inside it doubled, so it stays in its field.
+        sw.Write(quote_field(ucbw) & "," & quote_field(ucbx) & "," & quote_field(ucby) & "," & quote_field(ucb61) & "," & quote_field(ucbz) & "," & quote_field(ucb2) & "," & quote_field(ucb3) & "," & quote_field(ucb11) & "," & quote_field(ucb1) & "," & _
+                 quote_field(ucb29) & "," & quote_field(ucb65) & "," & quote_field(ucb66) & "," & _
+                 quote_field(ubs) & "," & quote_field(upl) & "," & quote_field(ucf) & "," & quote_field(ura) & "," & quote_field(uqr) & "," & _
+            quote_field(up1bs) & "," & quote_field(up1pl) & "," & quote_field(up1cf) & "," & quote_field(up1ra) & "," & quote_field(up1qr) & "," & _
+    quote_field(up2bs) & "," & quote_field(up2pl) & "," & quote_field(up2cf) & "," & quote_field(up2ra) & "," & quote_field(up2qr) & "," & _
+    quote_field(ucb36x) & "," & quote_field(ucb68) & "," & quote_field(ucb1x) & "," & quote_field(ucb1y) & "," & quote_field(uhp1) & "," & quote_field(ulp1) & "," & _
+ quote_field(uhp2) & "," & quote_field(ulp2) & "," & quote_field(uhp3) & "," & quote_field(ulp3) & "," & quote_field(uhp4) & "," & quote_field(ulp4) & "," & quote_field(ut1) & "," & _
+    quote_field(ut2) & "," & quote_field(ut3) & "," & quote_field(ut4) & "," & quote_field(ut5) & "," & quote_field(ut6) & "," & quote_field(ut7) & "," & quote_field(ut8) & "," & _
+    quote_field(ut9) & "," & quote_field(ucb60) & "," & quote_field(ucb52) & "," & quote_field(uxp1) & "," & quote_field(uxp2) & "," & _
+    quote_field(ucb10) & "," & quote_field(ucb12) & "," & quote_field(ucb13) & "," & quote_field(ucb14) & "," & quote_field(ucb15) & "," & quote_field(ucb17) & "," & _
+    quote_field(ucb18) & "," & quote_field(ucb19) & "," & quote_field(ucb20) & "," & quote_field(ucb20x) & "," & quote_field(ucb20y) & "," & quote_field(ucb21) & "," & _
+    quote_field(ucb21x) & "," & quote_field(ucb22) & "," & quote_field(ucb6x) & "," & quote_field(ucb6y) & "," & quote_field(ucb36) & "," & quote_field(ucb37) & "," & _
+    quote_field(ucb38) & "," & quote_field(ucb39) & "," & quote_field(ucb30) & "," & quote_field(ucb31) & "," & quote_field(ucb32) & "," & quote_field(ucb15x) & "," & _
+    quote_field(ucb13x) & "," & quote_field(ucb15y) & "," & quote_field(ucb33) & "," & quote_field(ucb33x) & "," &
+  quote_field(ucb34) & "," & quote_field(ucb35) & "," & quote_field(ucb40) & "," & quote_field(ucb41) & "," & quote_field(ucb42) & "," & quote_field(ucb43) & "," & _
+  quote_field(ucb43x) & "," & quote_field(ucb58) & "," & quote_field(ucb44) & "," & quote_field(ucb46) & "," & quote_field(ucb47) & "," & quote_field(ucb57) & "," & _
+  quote_field(ucb48) & "," & quote_field(ucb50) & "," & quote_field(ucb49) & "," & quote_field(ucb51) & "," & quote_field(ucb67) & "," & quote_field(ucb30x) & "," & _
+  quote_field(ucb15z) & "," & quote_field(ucb20z) & "," & quote_field(ucb69) & "," & quote_field(ucb70) & "," & quote_field(ucb8y) & "," & quote_field(ucb53) & "," & _
+  quote_field(ucb21y) & "," & quote_field(ucb59) & "," & quote_field(ucb73) & "," & quote_field(ucb62) & "," & quote_field(ucb63) & "," & _
+   quote_field(ucb4) & "," & quote_field(ucb5) & "," & quote_field(ucb6) & "," & quote_field(ucb7) & "," & quote_field(ucb8) & "," & quote_field(ucb8x) & "," & quote_field(ucb9) & "," & _
+   quote_field(ucb64) & "," & quote_field(ubva) & "," & quote_field(uitr) & "," & quote_field(ucb24) & "," & quote_field(ucb56) & "," & quote_field(ucb26) & "," & _
+   quote_field(ucb27) & "," & quote_field(ucb28) & "," & quote_field(ucb45) & "," & quote_field(ucb71) & "," & quote_field(ucb54) & "," & quote_field(ucb55) & "," & _
+   quote_field(ucb25) & "," & quote_field(ucb40x) & "," & quote_field(ucb72) & "," & quote_field(ucb16) & "," & quote_field(ucb23) & "," & quote_field(ucb74) & "," & _
+    quote_field(ucb75) & "," & quote_field(ucb76) & "," & quote_field(uxp3) & "," & quote_field(uxp4))
         ' Close flushes the single line to disk. No line break is written after it.
         sw.Close()
         sw.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' Encloses a value holding a comma or a double quote in quotes, so it reads back as one field.
+    ''' </summary>
+    Public Function quote_field(ByVal s As String) As String
+        If InStr(s, ",") = 0 And InStr(s, """") = 0 Then Return s
+        Return """" & Replace(s, """", """""") & """"
+    End Function
 
     ''' <summary>
     ''' Puts the compound annual growth rate, as a percent rounded to two places, in the shared

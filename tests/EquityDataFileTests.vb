@@ -199,7 +199,7 @@ Public Class EquityDataFileTests
         Dim ra As String = Statement(folder, "ra.csv", "Operating Profit Margin(%),18,17,16,15,14")
         Dim page1 As project = AppForms.project
         page1.Show()
-        page1.cbw.Text = "New Co" : page1.cb66.Text = "12.5"
+        page1.cbw.Text = "New Co, Ltd" : page1.cb66.Text = "12.5"
         page1.pl.Text = pl : page1.ra.Text = ra
         Dim view As String = Modal(Sub() page1.printy.PerformClick())(0)
         Assert.Contains("Return of Stock in Last one Year in %:      12.5" & vbCrLf, view)
@@ -220,9 +220,13 @@ Public Class EquityDataFileTests
         Assert.True(page1.Visible AndAlso page1.Enabled)
         page1.OK.PerformClick()
         Assert.True(page1.IsDisposed)
-        Dim saved As String() = Fields(file_name)
+        ' The comma typed in the name stays inside the first field when the record is read back.
+        Dim saved As String()
+        Using csv As New TextFieldParser(file_name) With {.Delimiters = {","}}
+            saved = csv.ReadFields()
+        End Using
         Assert.Equal(138, saved.Length)
-        Assert.Equal({"New Co", "12.5", pl, ra}, {saved(0), saved(11), saved(13), saved(15)})
+        Assert.Equal({"New Co, Ltd", "12.5", pl, ra}, {saved(0), saved(11), saved(13), saved(15)})
         Assert.Equal({"14.87", "16", "18", "17", "5.26"}, {saved(53), saved(68), saved(63), saved(64), saved(98)})
     End Sub
 
