@@ -19,6 +19,7 @@ Module Module10
     ''' its "Book Value (Rs)" row.
     ''' </summary>
     Public Sub bs_sec()
+        cash = 0
         cash_p1 = 0
         cash_p2 = 0
         cash_main = 0
@@ -36,6 +37,7 @@ Module Module10
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up1bs)
                 parser.Delimiters = delimiters
 
+                Try
                 While Not parser.EndOfData()
                     ' Every row needs at least six fields, because Data(5) is read for every row.
                     ' Only the first value column, a2, feeds the figures.
@@ -99,8 +101,10 @@ Module Module10
                         Exit While
                     End If
                 End While
-                parser.Close()
-                parser.Dispose()
+                Finally
+                    parser.Close()
+                    parser.Dispose()
+                End Try
             End If
         End If
 
@@ -118,6 +122,7 @@ Module Module10
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up2bs)
                 parser.Delimiters = delimiters
 
+                Try
                 While Not parser.EndOfData()
                     Data = parser.ReadFields()
 
@@ -198,8 +203,10 @@ Module Module10
                         Exit While
                     End If
                 End While
-                parser.Close()
-                parser.Dispose()
+                Finally
+                    parser.Close()
+                    parser.Dispose()
+                End Try
             End If
         End If
     End Sub
