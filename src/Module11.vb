@@ -38,6 +38,8 @@ Module Module11
     ''' turnover. It uses ev_p1, ev_p2 and ev_main, so bs_sec must have run first.
     ''' </summary>
     Public Sub RA_SEC()
+        roe_p1 = 0 : npm_p1 = 0 : opm_p1 = 0 : roce_p1 = 0 : err_p1 = 0 : itr_p1 = 0 : eveb_p1 = 0
+        roe_p2 = 0 : npm_p2 = 0 : opm_p2 = 0 : roce_p2 = 0 : err_p2 = 0 : itr_p2 = 0 : eveb_p2 = 0
         ' An empty path skips this peer. A missing file ends the routine, so no sector averages
         ' are written.
         If (up1ra <> "") Then
@@ -113,8 +115,7 @@ Module Module11
 
                     If (a1 = "Earning Retention Ratio") Then
                         ' Uses roe_p1, so the "Return On Net Worth(%)" row must come before this
-                        ' row in the file. Otherwise the value left from an earlier run, or 0, is
-                        ' used.
+                        ' row in the file. Otherwise 0 is used.
                         err_p1 = Val(a2) * roe_p1
 
                     End If
@@ -219,9 +220,12 @@ Module Module11
                         Dim temp21 As Double
                         temp21 = opm_main * sales_main / 100
 
-                        ' This multiple has no check for a zero or negative margin. A zero margin
-                        ' here yields Infinity, which then carries into the average.
-                        eveb_main = ev_main / temp21
+                        ' A zero or negative margin records a multiple of 0, as for the peers.
+                        If opm_main <= 0 Then
+                            eveb_main = 0
+                        Else
+                            eveb_main = ev_main / temp21
+                        End If
 
                         eveb_sec = eveb_main + eveb_p1 + eveb_p2
                         eveb_sec = eveb_sec / 3
