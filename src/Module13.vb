@@ -117,7 +117,7 @@ Module Module13
                     _64a = Math.Round(_64a, 2)
                     project_Z_edit.cb63.Text = _64a.ToString()
                     ' The Book Value row ends the read, so rows after it are never looked at.
-                    Exit Sub
+                    Exit While
                 End If
 
             End While
