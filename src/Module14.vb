@@ -160,7 +160,7 @@ Module Module14
                 If a1 = "Book Value (Rs)" Then
                     project_ZZ_edit.bva.Text = (a2)
                     ' The Book Value row ends the read, so rows after it are not read.
-                    Exit Sub
+                    Exit While
                 End If
 
             End While
