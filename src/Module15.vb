@@ -414,7 +414,7 @@ Module Module15
                 project_ZZ_edit.bva.Text = Val(a2)
 
 
-                Exit Sub
+                Exit Do
             End If
 
 
