@@ -23,6 +23,7 @@ Module Module16
         'load the file
         parser = My.Computer.FileSystem.OpenTextFieldParser(ucf)
         parser.Delimiters = delimiters
+        Try
 
 
         Do While Not parser.EndOfData
@@ -78,8 +79,10 @@ Module Module16
 
         Loop
 
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
 
     End Sub
 
