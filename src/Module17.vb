@@ -33,6 +33,7 @@ Module Module17
             parser.Delimiters = delimiters
 
 
+            Try
             Do While Not parser.EndOfData
 
                 'update the data
@@ -149,9 +150,11 @@ Module Module17
                 Dim myval As Double = Val(project_ZZ_edit.cb6.Text)
 
 
-                myval = myval * 100 / Val(project_ZZ_edit.bva.Text)
-                myval = Math.Round(myval, 2)
-                project_ZZ_edit.cb4.Text = myval.ToString
+                If Val(project_ZZ_edit.bva.Text) <> 0 Then
+                    myval = myval * 100 / Val(project_ZZ_edit.bva.Text)
+                    myval = Math.Round(myval, 2)
+                    project_ZZ_edit.cb4.Text = myval.ToString
+                End If
 
 
                 ' nn is private to this module and is not changed in it, so only the label decides
@@ -166,8 +169,10 @@ Module Module17
 
             Loop
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         End If
 
