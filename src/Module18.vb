@@ -84,10 +84,10 @@ Module Module18
                         If a1 = "Earning Per Share (Rs)" Then
                             epsCurrent1 = Val(a2)
                             epsPrevious1 = Val(a3)
-                            ' A zero previous EPS is replaced by 1 to avoid dividing by zero.
+                            ' A zero or negative previous EPS is replaced by 1 to avoid dividing by zero.
                             ' Growth is then measured against 1. Example: 12 against 10 gives
                             ' (12/10 - 1) * 100 = 20%.
-                            If epsPrevious1 = 0 Then epsPrevious1 = 1
+                            If epsPrevious1 <= 0 Then epsPrevious1 = 1
                             epsCurrent1 = (epsCurrent1 / epsPrevious1 - 1) * 100
                             epsCurrent1 = Math.Round(epsCurrent1, 2)
                             eps_y_p1 = epsCurrent1
@@ -121,7 +121,7 @@ Module Module18
                         If a1 = "Net Sales" Then
                             salesCurrent1 = Val(a2)
                             salesPrevious1 = Val(a3)
-                            If salesPrevious1 = 0 Then salesPrevious1 = 1
+                            If salesPrevious1 <= 0 Then salesPrevious1 = 1
                             salesCurrent1 = (salesCurrent1 / salesPrevious1 - 1) * 100
                             salesCurrent1 = Math.Round(salesCurrent1, 2)
                             p1_sales_y = salesCurrent1
@@ -190,7 +190,7 @@ Module Module18
                         If a1 = "Earning Per Share (Rs)" Then
                             epsCurrent2 = Val(a2)
                             epsPrevious2 = Val(a3)
-                            ' Unlike peer 1, a negative previous EPS is also replaced by 1 here.
+                            ' As for peer 1, a negative previous EPS is also replaced by 1 here.
                             If epsPrevious2 <= 0 Then epsPrevious2 = 1
                             epsCurrent2 = (epsCurrent2 / epsPrevious2 - 1) * 100
                             epsCurrent2 = Math.Round(epsCurrent2, 2)
@@ -219,7 +219,7 @@ Module Module18
                         If a1 = "Net Sales" Then
                             salesCurrent2 = Val(a2)
                             salesPrevious2 = Val(a3)
-                            ' Unlike peer 1, a negative previous sales figure is also replaced by
+                            ' As for peer 1, a negative previous sales figure is also replaced by
                             ' 1 here.
                             If salesPrevious2 <= 0 Then salesPrevious2 = 1
                             salesCurrent2 = (salesCurrent2 / salesPrevious2 - 1) * 100
