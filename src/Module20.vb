@@ -37,6 +37,7 @@ Module Module20
                 Exit Sub
             Else
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up1bs)
+                Try
                 parser.Delimiters = delimiters
                 While Not parser.EndOfData
                     ' Each row needs at least six fields. A shorter row makes Data(5) throw.
@@ -94,8 +95,10 @@ Module Module20
                         Exit While
                     End If
                 End While
+                Finally
                 parser.Close()
                 parser.Dispose()
+                End Try
             End If
 
         End If
