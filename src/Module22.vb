@@ -12,7 +12,7 @@ Module Module22
             Else
                 parser = My.Computer.FileSystem.OpenTextFieldParser(upl)
                 parser.Delimiters = delimiters
-
+                Try
                 While Not parser.EndOfData
                     Data = parser.ReadFields()
                     a1 = Data(0)
@@ -41,8 +41,10 @@ Module Module22
                         Exit While
                     End If
                 End While
+                Finally
                 parser.Close()
                 parser.Dispose()
+                End Try
             End If
         End If
     End Sub
