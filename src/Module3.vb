@@ -9,9 +9,11 @@ Module Module3
         End If
         '
         parser = My.Computer.FileSystem.OpenTextFieldParser(ubs)
+        Try
         parser.Delimiters = delimiters
         '
         Dim c1, c2, c3, c4, c5, inv_gr As Double
+        cash = 0
         '
         While Not parser.EndOfData
             Data = parser.ReadFields()
@@ -86,8 +88,10 @@ Module Module3
                 Exit While
             End If
         End While
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
         '
     End Sub
 End Module
