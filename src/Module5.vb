@@ -347,7 +347,7 @@ Module Module5
                 If a1 = "Book Value" Then
                     project_ZZ.bva.Text = a2
                     ' The Book Value row ends the read, and rows after it are never processed.
-                    Exit Sub
+                    Exit While
                 End If
 
             End While
