@@ -55,7 +55,7 @@ Module Module6
 
                 If a1 = "Closing Cash & Cash Equivalents" Then
                     ' Reading stops at this row, so only the rows before it are used.
-                    Exit Sub
+                    Exit While
                 End If
 
             End While
