@@ -143,7 +143,7 @@ Module Module7
                     Else
                         project_Y.cb30.Text = "No"
                     End If
-                    Exit Sub
+                    Exit While
                 End If
 
 
