@@ -17,6 +17,7 @@ Module Module9
     ''' </summary>
     Sub QR_Sec()
         Dim dilutedEps1, dilutedEps2 As Double
+        pe_p1 = 0 : peg_p1 = 0
 
         'Quarterly results for PEER 1
         If up1qr <> "" Then
@@ -27,6 +28,7 @@ Module Module9
             End If
 
             parser = My.Computer.FileSystem.OpenTextFieldParser(up1qr)
+            Try
             parser.Delimiters = delimiters
 
             Do While Not parser.EndOfData
@@ -58,8 +60,7 @@ Module Module9
                     pe_p1 = Math.Round(pe_p1, 2)
                 End If
 
-                ' This row ends the loop, so Diluted EPS must appear above it, or pe_p1 keeps an
-                ' earlier value.
+                ' This row ends the loop, so Diluted EPS must appear above it, or pe_p1 stays 0.
                 If a1 = "- Per. of shares (as a % of the total Share Cap. of the company)" Then
                     ' P/E is divided by yearly EPS growth in percent: a P/E of 20 with 25 percent
                     ' growth gives 0.8.
@@ -68,8 +69,10 @@ Module Module9
                 End If
             Loop
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         End If
 
@@ -82,6 +85,7 @@ Module Module9
             End If
 
             parser = My.Computer.FileSystem.OpenTextFieldParser(up2qr)
+            Try
             parser.Delimiters = delimiters
 
             Do While Not parser.EndOfData
@@ -130,8 +134,10 @@ Module Module9
                 End If
             Loop
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         End If
 
