@@ -15,6 +15,7 @@ Public Class NEFF
         ' Opening the file throws if file_name does not point to a readable file.
         parser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         parser.Delimiters = New String() {","}
+        Try
 
         ' Every record overwrites the same fields, so only the last row in the file is kept. If
         ' the file is empty, the fields keep whatever they held before.
@@ -161,9 +162,11 @@ Public Class NEFF
             uxp3 = fields(136)
             uxp4 = fields(137)
         Loop
+        Finally
         ' Releases the file handle so the file can be opened again.
         parser.Close()
         parser.Dispose()
+        End Try
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Refresh()
@@ -200,7 +203,7 @@ Public Class NEFF
         ' 6. PEG > PEG_Sector
         ' ====================================================================================
 
-        If Val(ucb1) / Val(ucb6) <= 10 Then
+        If Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= 10 Then
             ' f1 counts the tests that pass. The verdict below needs all six.
             f1 = f1 + 1
             a = "P/ E < = 10:      True" & lf & lf
