@@ -200,6 +200,7 @@ Public Class NPM_Sales_G
         ' The file is read as comma-delimited fields. The column positions below define its
         ' layout, so reordering them misreads existing files.
         parser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         Dim delimeters(0) As String
         delimeters(0) = ","
         parser.Delimiters = delimeters
@@ -348,8 +349,10 @@ Public Class NPM_Sales_G
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
         End While
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
 
 
         ' Only the fields shown on this form are copied to the boxes. The remaining globals are
