@@ -12,6 +12,7 @@ Public Class Net_Cash
         Me.Refresh()
 
         Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         ' Fields in double quotes may hold commas, because the parser treats quotes as enclosing a
         ' field by default.
         parser.Delimiters = New String() {","}
@@ -189,10 +190,12 @@ Public Class Net_Cash
         End While
         'END Of READING CROSS REFERENCED DATA
 
+        Finally
         parser.Close()
         ' parser.Close runs before this call, so the parser is released twice. Both calls end the
         ' same file handle.
         parser.Dispose()
+        End Try
 
     End Sub
 
