@@ -23,6 +23,7 @@ Public Class New_High
 
         ' file_name must be set before this form loads.
         Dim MyReader As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
 
         Dim currentRow As String()
@@ -180,8 +181,10 @@ Public Class New_High
 
         End While
 
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
     End Sub
 
@@ -256,7 +259,7 @@ Public Class New_High
 
         ' Volume > = 1.5 * Ave. Volume
 
-        If Val(ut5) > (1.5 * Val(ut6)) Then
+        If Val(ut5) >= (1.5 * Val(ut6)) Then
             points += 1
             b6 = "Volume > = 1.5 * Ave. Volume:      True" & lf & lf
 
