@@ -15,6 +15,7 @@ Public Class Our_Own
 
         ' TextFieldParser treats quoted fields as enclosed by default, so a comma inside quotes
         ' stays in one field.
+        Try
         MyReader.Delimiters = New String() {","}
         Dim currentRow As String()
         ' Each row overwrites every field, so only the last row's values survive. An empty file
@@ -165,8 +166,10 @@ Public Class Our_Own
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
         Loop
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Refresh()
@@ -359,7 +362,7 @@ Public Class Our_Own
         End If
         ' PEG is P/E divided by EPS growth Y/Y. For example, P/E 15 and growth 20 give 0.75, which
         ' passes. Zero growth with a positive P/E gives an infinite PEG and fails.
-        If (Val(ucb1) / Val(ucb6)) / Val(ucb6x) <= 1 Then
+        If Val(ucb6) > 0 And Val(ucb6x) > 0 And (Val(ucb1) / Val(ucb6)) / Val(ucb6x) <= 1 Then
             i = i + 1
             puc176 = " PEG < = 1.0:      True" & lf & lf
         Else

@@ -118,13 +118,14 @@ Public Class Criteria23Tests
 
     <Fact>
     Public Sub OurOwnScoresPickedFileAndCountsALossInTheCurrentYear()
-        ' A loss this year (EPS -2) fails "No Loss" whatever the price.
+        ' A loss this year (EPS -2) fails "No Loss" whatever the price, and its negative PEG fails too.
         PickEqu(111, "-2", 79, "0.4")
         Dim f As New Our_Own
         Dim r = Assert.Single(Press(f))
         Assert.Contains(" D/E < = 0.6:      True", r)
         Assert.Contains(" No Loss in Last 5 Year:      False", r)
-        Assert.Contains("Total Points out of 32 = 15  Rating : Poor - Avoid.", r)
+        Assert.Contains(" PEG < = 1.0:      False", r)
+        Assert.Contains("Total Points out of 32 = 14  Rating : Poor - Avoid.", r)
     End Sub
 
     <Fact>
