@@ -23,6 +23,7 @@ Public Class PSR
 
         ' Every row overwrites the same fields, so only the last row's values remain when the loop
         ' ends.
+        Try
         While Not MyReader.EndOfData
 
             ' Each row must have at least 138 fields (index 0 to 137), or the indexing below
@@ -207,9 +208,11 @@ Public Class PSR
             uxp4 = currentrow(137)
 
         End While
+        Finally
         ' Closing after the loop releases the file, so it can be edited while the form stays open.
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
