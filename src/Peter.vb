@@ -18,6 +18,7 @@ Public Class Peter
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         Dim currentRow As String()
         MyReader.Delimiters = New String() {","}
+        Try
         ' Every row overwrites the same variables, so only the last row's values are kept. An
         ' empty file leaves them holding whatever they held before.
         While Not MyReader.EndOfData
@@ -163,8 +164,10 @@ Public Class Peter
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
         '-------------------------------------------------------
     End Sub
 
@@ -242,13 +245,13 @@ Public Class Peter
         ' ucb6x makes the quotient infinite or NaN, and both comparisons then come out False.
         PEG1 = Val(ucb1) / Val(ucb6)
         peg2 = PEG1 / Val(ucb6x)
-        If peg2 < 0.75 Then
+        If peg2 > 0 AndAlso peg2 < 0.75 Then
             i = i + 1
             PEG = "PEG < 0.75:      True" & lf & lf
         Else
             PEG = "PEG < 0.75:      False" & lf & lf
         End If
-        If PEG1 < 20 Then
+        If PEG1 > 0 AndAlso PEG1 < 20 Then
             i = i + 1
             a2 = "P/E < 20:      True" & lf & lf
         Else
