@@ -12,9 +12,10 @@ Public Class Philip
         Refresh()
         Dim currentrow As String()
 
-        ' file_name must name an existing comma-delimited file. The parser is closed only after
-        ' the loop reaches the end of the data.
+        ' file_name must name an existing comma-delimited file. The parser is closed when the
+        ' loop ends, whether it reaches the end of the data or a row fails.
         Dim parser As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
 
         parser.Delimiters = New String() {","}
         While Not (parser.EndOfData)
@@ -163,8 +164,10 @@ Public Class Philip
             uxp4 = currentrow(137)
 
         End While
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -264,11 +267,11 @@ Public Class Philip
 
         ' Price is divided by ucb6, then by ucb6x. For example, 100 / 10 = 10, then 10 / 25 = 0.4,
         ' which passes. These are Double divisions, so a zero divisor gives Infinity or NaN
-        ' instead of an exception, and both fail the < 0.5 test. A negative divisor gives a
-        ' negative ratio, which passes.
+        ' instead of an exception, and both fail the test. A negative divisor gives a
+        ' negative ratio, which fails.
         peg1 = Val(ucb1) / Val(ucb6)
         peg1 = peg1 / Val(ucb6x)
-        If peg1 < 0.5 Then
+        If peg1 > 0 AndAlso peg1 < 0.5 Then
             y = y + 1
             peg = " PEG < 0.5:      True" & lf & lf
         Else
