@@ -21,6 +21,7 @@ Public Class Piotroski
 
         ' OpenTextFieldParser throws if file_name does not name an existing file.
         Dim parser2 As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         Dim delimiters2 As String() = New String() {","}
         parser2.Delimiters = delimiters2
 
@@ -190,8 +191,10 @@ Public Class Piotroski
 
         End While
 
+        Finally
         parser2.Close()
         parser2.Dispose()
+        End Try
 
     End Sub
 
@@ -306,6 +309,7 @@ Public Class Piotroski
         If uqr <> "" And System.IO.File.Exists(uqr) Then
 
             parser = My.Computer.FileSystem.OpenTextFieldParser(uqr)
+            Try
             parser.Delimiters = delimiters
 
             ' The scan stops at the first row labelled "No Of Shares (Crores)". If no row has that
@@ -343,8 +347,10 @@ Public Class Piotroski
 
             Loop
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         Else
             MsgBox("QTR Result File not Found", MsgBoxStyle.OkOnly, "However Program will Continue.")
