@@ -14,6 +14,7 @@ Public Class Rapid_Growth
         Dim x As String()
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = _
           My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         ' Every row overwrites the same fields, so only the last row of the file takes effect, and
         ' an empty file leaves them unchanged.
@@ -65,8 +66,10 @@ Public Class Rapid_Growth
             uxp3 = x(136) : uxp4 = x(137)
             '---------------------------------
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
         '==============================================================
 
 
