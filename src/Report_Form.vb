@@ -63,10 +63,13 @@ Public Class Report_Form
         Dim strx, stry As String
         ' Each page restarts at the top left, overriding the positions set before printing.
         YX = 100 : X1 = 50
-        e.Graphics.DrawString("DISPLAYING VALUATION REPORT :", New Font("Times New Roman", 16), Brushes.Black, X1, YX)
+        Dim fontTitle As Font = New System.Drawing.Font("Times New Roman", 16)
+        e.Graphics.DrawString("DISPLAYING VALUATION REPORT :", fontTitle, Brushes.Black, X1, YX)
+        fontTitle.Dispose()
         strx = "" : line = "Date : " & Format(Date.Today, "dd MMMM yyyy")
         YX = YX + 40
-        e.Graphics.DrawString(line, New Font("Arial", 10), Brushes.Black, X1, YX)
+        Dim font10 As Font = New System.Drawing.Font("Arial", 10)
+        e.Graphics.DrawString(line, font10, Brushes.Black, X1, YX)
         YX = YX + 40
         Dim fontx As Font = New System.Drawing.Font("Arial", 8)
         Dim hc As Integer
@@ -86,8 +89,9 @@ Public Class Report_Form
                     If YX > 0.9 * ((.PaperSize.Height) - .Margins.Bottom) Then
                         YX = PrintDocumentz.DefaultPageSettings.PaperSize.Height - PrintDocumentz.DefaultPageSettings.Margins.Bottom
                         pg = "Page No. : " & pn.ToString
-                        e.Graphics.DrawString(pg, New Font("Arial", 10), Brushes.Black, X1, YX)
+                        e.Graphics.DrawString(pg, font10, Brushes.Black, X1, YX)
                         pn = pn + 1 : i = 1 : itx = itx + 1
+                        font10.Dispose() : fontx.Dispose()
                         e.HasMorePages = True : Exit Sub
                     End If
                 End With
@@ -98,7 +102,8 @@ Public Class Report_Form
         ' The final page gets its number after the last line.
         pg = "Page No. : " & pn.ToString
         YX = PrintDocumentz.DefaultPageSettings.PaperSize.Height - PrintDocumentz.DefaultPageSettings.Margins.Bottom
-        e.Graphics.DrawString(pg, New Font("Arial", 10), Brushes.Black, X1, YX)
+        e.Graphics.DrawString(pg, font10, Brushes.Black, X1, YX)
+        font10.Dispose() : fontx.Dispose()
         e.HasMorePages = False
     End Sub
 
