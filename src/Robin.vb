@@ -16,6 +16,7 @@ Public Class Robin
               My.Computer.FileSystem.OpenTextFieldParser(Module1.file_name)
 
         MyReader.Delimiters = New String() {","}
+        Try
         ' Each row overwrites every field, so only the last row of the file survives. A row with
         ' fewer than 138 fields throws on indexing.
         Do While MyReader.EndOfData = False
@@ -167,8 +168,10 @@ Public Class Robin
 
         Loop
 
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
 
 
@@ -241,7 +244,7 @@ Public Class Robin
 
         If Val(ucb6x) >= 0 Then P1 = P1 + 1 : v2 = " EPS_G_Y/Y > = 0:      True" & lf & lf Else v2 = " EPS_G_Y/Y > = 0:      False" & lf & lf
 
-        If Val(ucb13x) > 0 Then P1 = P1 + 1 : v8 = " Sales_G_Y/Y > = 0:      True" & lf & lf Else v8 = " Sales_G_Y/Y > = 0:      False" & lf & lf
+        If Val(ucb13x) >= 0 Then P1 = P1 + 1 : v8 = " Sales_G_Y/Y > = 0:      True" & lf & lf Else v8 = " Sales_G_Y/Y > = 0:      False" & lf & lf
 
         ' The volume must reach 1.25 times the average. For example, 125000 against 100000 passes
         ' and 124999 fails.
