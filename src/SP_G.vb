@@ -16,6 +16,7 @@ Public Class SP_G
         Dim MyReader As FileIO.TextFieldParser
         'Open the file specified into the TextFieldParser...Do not attempt to open a OpenTextFileReader on that file
         MyReader = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         'retrieve a collections of strings uUsing the etreived delimiter information. A string array is required to do this
         MyReader.Delimiters = New String() {","}
         'Read from the file Until empty
@@ -162,8 +163,10 @@ Public Class SP_G
             uxp3 = strFields(136)
             uxp4 = strFields(137)
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -200,7 +203,7 @@ Public Class SP_G
         ' = 12.5 and Val("1,234") = 1. The division is Double, so a zero divisor gives Infinity or
         ' NaN instead of an exception, and NaN fails every comparison. For example, 300 / 100 = 3
         ' against 1.5 * 2 = 3 is True, because equality passes.
-        If Val(ucb1) / Val(ubva) >= 1.5 * Val(ucb25) Then
+        If Val(ubva) <> 0 AndAlso Val(ucb1) / Val(ubva) >= 1.5 * Val(ucb25) Then
             total += 1
             lll1 = " P/BV > = 1.5 * P/BV_Sector:      True" & lf & lf
         Else
@@ -208,7 +211,7 @@ Public Class SP_G
         End If
         ' The same rule with ucb6 as the divisor and ucb23 as the sector figure. For example, 300
         ' / 20 = 15 against 1.5 * 12 = 18 is False.
-        If Val(ucb1) / Val(ucb6) >= 1.5 * Val(ucb23) Then
+        If Val(ucb6) <> 0 AndAlso Val(ucb1) / Val(ucb6) >= 1.5 * Val(ucb23) Then
             total += 1
             lll2 = "P/E > = 1.5 * P/E_Sector:      True" & lf & lf
         Else
@@ -216,7 +219,7 @@ Public Class SP_G
         End If
         ' The product is formed before the division. For example, 50 * 1000 / 20000 = 2.5 against
         ' 1.5 * 1.6 = 2.4 is True.
-        If Val(ucb1) * Val(ucb10) / Val(ucb13) >= 1.5 * Val(ucb27) Then
+        If Val(ucb13) <> 0 AndAlso Val(ucb1) * Val(ucb10) / Val(ucb13) >= 1.5 * Val(ucb27) Then
             total += 1
             lll3 = "PSR > = 1.5 * PSR_Sector:      True" & lf & lf
         Else
