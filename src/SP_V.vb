@@ -13,6 +13,7 @@ Public Class SP_V
         Dim strLine As String()
         Dim f As Microsoft.VisualBasic.FileIO.TextFieldParser
         f = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         Dim delimiters As String() = New String() {","}
         f.Delimiters = delimiters
         ' Every record overwrites the same fields, so only the last record's values remain; an
@@ -160,10 +161,11 @@ Public Class SP_V
             uxp3 = strLine(136)
             uxp4 = strLine(137)
         End While
-        ' Close and Dispose run only when the loop finishes, so an exception above leaves the
-        ' parser open.
+        Finally
+        ' Close and Dispose run whether the loop finishes or an exception above ends it.
         f.Close()
         f.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
