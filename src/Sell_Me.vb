@@ -28,6 +28,7 @@ Public Class Sell_Me
 
         ' Every row overwrites the same fields, so only the last row's values survive. An empty
         ' file leaves the fields as they were.
+        Try
         Do Until parser.EndOfData
             Data = parser.ReadFields
 
@@ -241,8 +242,10 @@ Public Class Sell_Me
 
 
         Loop
-        parser.Close()
-        parser.Dispose()
+        Finally
+            parser.Close()
+            parser.Dispose()
+        End Try
 
     End Sub
 
@@ -591,6 +594,7 @@ Public Class Sell_Me
             ' The parser and delimiters are reused for the ratio file named by ura.
             parser = My.Computer.FileSystem.OpenTextFieldParser(ura)
             parser.Delimiters = delimiters
+            Try
 
             ' Stops at the first row whose first field matches. If no row matches, sell22 stays ""
             ' and the rule neither prints nor scores. Each row read needs at least six fields.
@@ -627,8 +631,10 @@ Public Class Sell_Me
                 End If
             Loop
 
-            parser.Close()
-            parser.Dispose()
+            Finally
+                parser.Close()
+                parser.Dispose()
+            End Try
 
         Else
             ' When the file is missing, sell22 stays "", so the report has no WC Days line and
@@ -687,6 +693,7 @@ Public Class Sell_Me
             ' (Crores)" decides, and a missing label leaves sell27 empty.
             parser = My.Computer.FileSystem.OpenTextFieldParser(uqr)
             parser.Delimiters = delimiters
+            Try
 
             Do Until parser.EndOfData
                 Data = parser.ReadFields
@@ -721,8 +728,10 @@ Public Class Sell_Me
             Loop
 
 
-            parser.Close()
-            parser.Dispose()
+            Finally
+                parser.Close()
+                parser.Dispose()
+            End Try
 
         Else
             MsgBox("QTR Result File not Found", , "However Program will Continue.")
