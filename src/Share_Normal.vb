@@ -303,6 +303,7 @@ Public Class Share_Normal
 
         ' Every record overwrites the same shared fields, so only the last line of the file stays
         ' in effect. Each line must have at least 138 fields, or the index into aa fails.
+        Try
         While Not parser.EndOfData
             aa = parser.ReadFields()
             ucbw = aa(0)
@@ -457,8 +458,10 @@ Public Class Share_Normal
             cb10.Text = ucb10
         End While
 
-        parser.Close()
-        parser.Dispose()
+        Finally
+            parser.Close()
+            parser.Dispose()
+        End Try
 
     End Sub
 End Class
