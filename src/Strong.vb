@@ -19,6 +19,7 @@ Public Class Strong
         ' the form does not load.
         Dim parser As FileIO.TextFieldParser = _
           My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
 
         Dim delimeter As String() = New String() {","} ' it will help us to find the fields and values in various lines of the .csv file
 
@@ -191,8 +192,10 @@ Public Class Strong
 
         End While
 
-        parser.Close()
-        parser.Dispose()
+        Finally
+            parser.Close()
+            parser.Dispose()
+        End Try
 
     End Sub
 
