@@ -19,6 +19,7 @@ Public Class Super
         ' before.
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         Dim currentRow As String()
+        Try
         MyReader.Delimiters = New String() {","}
         While Not MyReader.EndOfData
             currentRow = MyReader.ReadFields()
@@ -163,8 +164,10 @@ Public Class Super
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
