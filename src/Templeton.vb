@@ -22,6 +22,7 @@ Public Class Templeton
         Dim parser As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         Dim currentRow As String()
         parser.Delimiters = New String() {","}
+        Try
 
         While Not parser.EndOfData
             ' Every row needs at least 138 fields (indexes 0 to 137). A shorter row throws
@@ -172,8 +173,10 @@ Public Class Templeton
             uxp4 = currentRow(137)
         End While
 
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
 
         '-------------------------------------------------------------
 
