@@ -15,6 +15,7 @@ Public Class Timeless
 
         Dim aa() As String
         Dim MyReader As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         ' Every row overwrites the same fields, so only the last row of the file survives. An
         ' empty file leaves them holding their earlier values. Each row must have at least 138
@@ -160,8 +161,10 @@ Public Class Timeless
             uxp3 = aa(136)
             uxp4 = aa(137)
         Loop
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
     End Sub
 
