@@ -23,6 +23,7 @@ Public Class Turn_Around
         Dim currentRow As String()
         Dim delimitersToUse As String() = New String() {","}
         MyReader.Delimiters = delimitersToUse
+        Try
         ' Each row needs at least 138 fields (indexes 0 to 137). A shorter row makes ReadFields'
         ' array index fail inside this loop.
         Do While Not MyReader.EndOfData
@@ -166,8 +167,10 @@ Public Class Turn_Around
             uxp3 = currentRow(136)
             uxp4 = currentRow(137)
         Loop
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
     End Sub
 
