@@ -15,6 +15,7 @@ Public Class Un_Loved
         ' finishes.
         Dim MyParserA As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         MyParserA.Delimiters = New String() {","}
+        Try
         ' Every row overwrites the same fields, so after the loop only the last row of the file is
         ' scored. An empty file leaves all fields as they were before loading.
         While Not MyParserA.EndOfData
@@ -160,8 +161,10 @@ Public Class Un_Loved
             uxp3 = MyFieldsA(136)
             uxp4 = MyFieldsA(137)
         End While
+        Finally
         MyParserA.Close()
         MyParserA.Dispose()
+        End Try
     End Sub
 
 
