@@ -18,6 +18,7 @@ Public Class Value_Momentum
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser
 
         MyReader = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
 
         Dim currentRow As String()
 
@@ -172,8 +173,10 @@ Public Class Value_Momentum
 
 
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
     End Sub
 
