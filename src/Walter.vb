@@ -12,6 +12,7 @@ Me.Refresh()
 
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.
             OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         
         Dim currentRow As String()
@@ -21,7 +22,7 @@ Me.Refresh()
         While Not MyReader.EndOfData
           
             ' Each row must have at least 138 fields, indexes 0 to 137. A shorter row throws and
-            ' stops the load before the reader is closed.
+            ' stops the load, and the reader is still closed.
             currentRow = MyReader.ReadFields()
             ucbw = currentRow(0)
             ucbx = currentRow(1)
@@ -188,8 +189,10 @@ Me.Refresh()
             uxp4 = currentRow(137)
 
         End While
+        Finally
             MyReader.Close()
             MyReader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
