@@ -15,6 +15,7 @@ Public Class Z_Scroe
         Dim currentRow As String()
 
         MyReader1.Delimiters = New String() {","}
+        Try
         While Not MyReader1.EndOfData
             currentRow = MyReader1.ReadFields()
 
@@ -177,8 +178,10 @@ Public Class Z_Scroe
             cb5.Text = ucb5
 
         End While
+        Finally
         MyReader1.Close()
         MyReader1.Dispose()
+        End Try
 
     End Sub
 
@@ -213,6 +216,12 @@ Public Class Z_Scroe
         If (Val(cb6.Text) <= 0.0) Then
             MsgBox("Value of EPS cannot be < = 0.0", MsgBoxStyle.OkOnly, "Data Error")
             cb6.Focus()
+            Exit Sub
+        End If
+
+        If (Val(cb70.Text) <= 0.0) Then
+            MsgBox("Value of Total Assets cannot be < = 0.0", MsgBoxStyle.OkOnly, "Data Error")
+            cb70.Focus()
             Exit Sub
         End If
 
