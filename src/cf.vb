@@ -17,6 +17,7 @@ Public Class cf
         ' Open stream and create read-only file stream
         '________________________________________________________
         Dim csvfile As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         '_____________________________________________________
         ' Define delimiter and CSV array
         '_____________________________________________________
@@ -172,11 +173,13 @@ Public Class cf
             uxp3 = csvFields(136)
             uxp4 = csvFields(137)
         Loop
+        Finally
         '_______________________________________________________________
         ' Close and dispose the TextFileParser object
         '_______________________________________________________________
         csvfile.Close()
         csvfile.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
