@@ -22,7 +22,7 @@ Public Class cigar_butt
         v3 = v3 / mktp * 2 / 3
         ' A zero result counts as not feasible. On this branch the previous value in sss is left
         ' as it was.
-        If v3 <= 0 Then
+        If v3 <= 0 OrElse Double.IsInfinity(v3) Then
             MsgBox("This Approach is not Feasible", , "Value is - Ve.")
             GoTo n2
         Else
