@@ -11,6 +11,7 @@ Public Class dividend
         Dim MyReader2 As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         Dim currentRow2 As String()
         MyReader2.Delimiters = New String() {","}
+        Try
         ' Every row overwrites the same fields, so only the last row's values survive. An empty
         ' file leaves them as they were.
         While Not MyReader2.EndOfData
@@ -164,8 +165,10 @@ Public Class dividend
             uxp4 = currentRow2(137)
 
         End While
+        Finally
         MyReader2.Close()
         MyReader2.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
