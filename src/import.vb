@@ -38,8 +38,12 @@ Public Class import
         '=============================================================
         Dim my_len As Integer = Len(file_name)
         ' Drops the last three characters to swap the extension, e.g. "C:\d\x.csv" (10 chars)
-        ' keeps "C:\d\x." and becomes "C:\d\x.equ". With no file chosen the length goes negative
-        ' and Left throws.
+        ' keeps "C:\d\x." and becomes "C:\d\x.equ". With no file chosen the import stops here
+        ' before Left is reached.
+        If my_len < 3 Then
+            MsgBox("File not found", , "Open Existing *.csv File")
+            Exit Sub
+        End If
         my_len = my_len - 3
         Dim my_left As String = Microsoft.VisualBasic.Left(file_name, my_len)
         Dim va_file As String = my_left & "equ"

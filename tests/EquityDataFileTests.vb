@@ -185,6 +185,8 @@ Public Class EquityDataFileTests
         Assert.Contains("File Imported from Template Option.", shown(0))
         Assert.EndsWith("File Name = " & equ, shown(0))
         Assert.Equal(sample, Fields(equ))
+        file_name = ""
+        Assert.Equal({"File not found"}, Modal(Sub() f.Button4.PerformClick()).ToArray())
         f.Button2.PerformClick()
     End Sub
 
