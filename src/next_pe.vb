@@ -27,6 +27,7 @@ Public Class next_pe
         Dim curr_line As String()
         ' The file stays open until the loop ends.
         parser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         delim = New String() {","}
         parser.Delimiters = delim
         ' Each row overwrites every field and both boxes, so only the last row stays on screen. An
@@ -184,7 +185,9 @@ Public Class next_pe
             ' it later with Val.
             g2.Text = ucb6x
         End While
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
     End Sub
 End Class
