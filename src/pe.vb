@@ -7,8 +7,8 @@ Public Class pe
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Val reads only the leading number and takes a period as the decimal point, so blank or
         ' non-numeric text gives 0 and fails the check. Only the first failing check is reported.
-        ' The EPS and book value boxes are not checked here, and a zero EPS makes the Double
-        ' divisions below give Infinity or NaN rather than raise an error.
+        ' The book value box is not checked here. EPS must be above 0.0 because the Double
+        ' divisions below would otherwise give Infinity or NaN rather than raise an error.
         If Val(cb1x.Text) <= 0.0 Then
             MsgBox("52 Week High cannot be < = 0.0", , "Data Error")
             cb1x.Focus()
@@ -21,6 +21,9 @@ Public Class pe
         ElseIf Val(lp1.Text) <= 0.0 Or Val(lp2.Text) <= 0.0 Or Val(lp3.Text) <= 0.0 Or Val(lp4.Text) <= 0.0 Then
             MsgBox("Low Price cannot be < = 0.0", , "Data Error")
             lp1.Focus()
+        ElseIf Val(cb6.Text) <= 0.0 Or Val(cb36.Text) <= 0.0 Or Val(cb37.Text) <= 0.0 Or Val(cb38.Text) <= 0.0 Or Val(cb39.Text) <= 0.0 Then
+            MsgBox("EPS cannot be < = 0.0", , "Data Error")
+            cb6.Focus()
         Else
             Dim str0, s1, s2, s3, s4, s5, s6, s7, separator, note, note_text As String
             Dim Label2, Label3, n17, n18, n19, n20, n21, n22, n23, n24 As String
@@ -147,6 +150,7 @@ Public Class pe
         ' OpenTextFieldParser throws if file_name does not exist. Fields are split on commas, and
         ' by the parser's default a quoted field containing a comma stays whole.
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         Dim currentRow As String()
         ' Every row overwrites the same shared values, so only the last row in the file reaches
@@ -384,8 +388,10 @@ Public Class pe
             bva.Text = ubva
 
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
         ' ************************************************************************
         cb1x.Text = ucb1x
         cb1y.Text = ucb1y
