@@ -33,6 +33,7 @@ Public Class project_edit
         ' as single fields, so a quoted value may contain commas.
         delimiters = {","}
         MyReader.Delimiters = delimiters
+        Try
         ' Every row writes over the same controls, so only the last row in the file survives. An
         ' empty file leaves every box as it was before the loop.
         While MyReader.EndOfData = False
@@ -186,8 +187,10 @@ Public Class project_edit
             project_ZZ_edit.xp3.Text = currentRow(136)
             project_ZZ_edit.xp4.Text = currentRow(137)
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' EXIT closes this page and all four later edit pages.
