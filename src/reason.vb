@@ -22,6 +22,7 @@ Public Class reason
         ' remain. An empty file leaves all fields as they were. Any record with fewer than 138
         ' fields (indices 0 to 137) throws IndexOutOfRangeException.
         Dim MyReader = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         Dim xm As String() = Nothing
         Do Until MyReader.EndOfData
@@ -166,9 +167,11 @@ Public Class reason
             uxp4 = xm(137)
 
         Loop
+        Finally
         MyReader.Close()
 
         MyReader.Dispose()
+        End Try
 
 
     End Sub
@@ -223,7 +226,7 @@ Public Class reason
 
         ' P/E is ucb1 / ucb6, for example 120 / 12 = 10, which passes. Val returns Double, so a
         ' zero ucb6 gives Infinity or NaN instead of an exception, and both compare False here.
-        If (Val(ucb1) / Val(ucb6) <= 12) Then
+        If (Val(ucb1) / Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= 12) Then
 
             tr = tr + 1
             p12 = " P/E < = 12" & ":      True" & lf & lf
@@ -234,7 +237,7 @@ Public Class reason
 
         ' PEG is P/E divided by ucb6x, for example 10 / 20 = 0.5, which passes. A zero ucb6x gives
         ' Infinity and fails.
-        If (Val(ucb1) / Val(ucb6) / Val(ucb6x) <= 1) Then
+        If (Val(ucb1) / Val(ucb6) > 0 AndAlso Val(ucb6x) > 0 AndAlso Val(ucb1) / Val(ucb6) / Val(ucb6x) <= 1) Then
 
             tr = tr + 1
             peg10 = " PEG < = 1.0" & ":      True" & lf & lf
