@@ -261,6 +261,7 @@ Public Class share_DDM
         ' Each row overwrites every field, so only the last row in the file remains. A row needs
         ' at least 138 fields, or indexing throws. Quoted fields may contain commas.
         Dim my_reader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         Dim mydelimiter As String() = {","}
         my_reader.Delimiters = mydelimiter
         Dim currentRow As String()
@@ -423,9 +424,10 @@ Public Class share_DDM
             cb6.Text = ucb6
             cb10.Text = ucb10
         End While
-
+        Finally
         my_reader.Close()
         my_reader.Dispose()
+        End Try
 
 
     End Sub
