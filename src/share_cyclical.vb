@@ -38,6 +38,14 @@ Public Class share_cyclical
             cb10.Focus()
             Exit Sub
         End If
+        Dim epc As Single = Math.Round(CSng(Val(cbz.Text) + (Val(cb3.Text) * (Val(cb2.Text) - Val(cbz.Text)))), 2)
+        Dim rgc As Single = Math.Round(CSng(Val(cb12.Text) - Val(cb11.Text)), 2)
+        If rgc < 0 Then rgc = 0
+        If rgc >= epc Then
+            MsgBox("Real Expected Growth cannot be > = Cost of Equity", 0, "Data Error")
+            cb12.Focus()
+            Exit Sub
+        End If
 
         ' czz fills zzz before the report dialog opens.
         Call czz()
@@ -94,8 +102,7 @@ Public Class share_cyclical
         ' 4/13) = 72.
         cv = (Val(c9_) * inf * (1 - (rg / ep)))
         ' Capitalises that flow as a growing perpetuity at ep - rg, so 72 / (0.13 - 0.04) = 800.
-        ' When rg equals ep the divisor is zero and cv comes out infinite or NaN rather than
-        ' raising an error.
+        ' The click refuses rg at or above ep, so the divisor stays positive.
         cv = cv / ((ep / 100) - (rg / 100))
         cv = Math.Round(cv, 2)
         ' Equity value is enterprise value plus cash less long term debt, so 800 + 50 - 150 = 700.
@@ -171,6 +178,7 @@ Public Class share_cyclical
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
         MyReader.Delimiters = New String() {","}
         Dim currentRow As String()
+        Try
         'Loop through all fields in the file.
         While Not MyReader.EndOfData
             currentRow = MyReader.ReadFields()
@@ -341,7 +349,9 @@ Public Class share_cyclical
             cb10.Text = ucb10
 
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 End Class

@@ -60,6 +60,8 @@ Public Class ValuationScreensTests
         Dim report = Modal(Sub() f.Button2.PerformClick())(0)
         Assert.DoesNotContain("Line left by another screen", report)
         Assert.Equal("Present Value of Enterprise (EV):      " & ev, LineOf(report, "Present Value of Enterprise"))
+        f.cb12.Text = "99"
+        Assert.Equal({"Real Expected Growth cannot be > = Cost of Equity"}, Modal(Sub() f.Button2.PerformClick()).ToArray())
         f.cb9.Text = "0"
         Assert.Equal({"Value of Net Cash Flow cannot be < = 0.0"}, Modal(Sub() f.Button2.PerformClick()).ToArray())
         f.Close()
