@@ -176,6 +176,7 @@ Public Class share_growth
         Dim MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser _
             (file_name)
         MyReader.Delimiters = New String() {","}
+        Try
         While Not MyReader.EndOfData
             currentrow = MyReader.ReadFields
             ucbw = currentrow(0)
@@ -330,7 +331,9 @@ Public Class share_growth
             cb8.Text = Val(ucb8) + Val(ucb8x)
             cb10.Text = ucb10
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 End Class
