@@ -21,6 +21,7 @@ Public Class takeover
         Me.Refresh()
 
         Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         Dim delimeters As String() = New String(0) {","}
 
         parser.Delimiters = delimeters
@@ -170,8 +171,10 @@ Public Class takeover
             uxp3 = fields(136)
             uxp4 = fields(137)
         End While
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
@@ -223,7 +226,7 @@ Public Class takeover
             a1 = " EV / EBITDA < = 6:      False" + lf + lf
         End If
 
-        If (Val(ucb1) / Val(ucb6) <= 15) Then
+        If (Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= 15) Then
             points += 1
             a2 = " P/E < = 15:      True" + lf + lf
         Else
