@@ -86,6 +86,7 @@ Public Class technicals
 
         ' ****************  Resistance-Support Entry Points  **********************
         s1 = 0
+        a1 = ""
 
         If uup4 = "Up" Then
             If uup1 = "Up" Then
@@ -149,8 +150,8 @@ Public Class technicals
 
         End If
 
-        ' If the trend text is none of Up, Down or Trading Zone, no branch sets a1, and it keeps
-        ' its earlier value.
+        ' If the trend text is none of Up, Down or Trading Zone, no branch sets a1, and it stays
+        ' empty.
         zzz = zzz + s_s + a1
 
         Dim g1, gr, g2 As String
