@@ -45,6 +45,7 @@ Public Class FCF
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser
         ' This throws if file_name does not name a readable file.
         MyReader = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         ' Each row overwrites every field, so only the last row's values stay in the fields and
         ' text boxes. Any row with fewer than 138 fields throws on the indexing below.
@@ -196,8 +197,10 @@ Public Class FCF
             cb10.Text = ucb10
             balance()
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 
     Sub czz()

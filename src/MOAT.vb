@@ -18,6 +18,7 @@ Public Class Moat
         ' file_name must name an existing file before the form loads, or opening the parser throws
         ' and no field below gets a value.
         csv_file_parser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
 
 
 
@@ -180,8 +181,10 @@ Public Class Moat
 
         ' The parser is closed only after the loop has finished, so an exception inside the loop
         ' leaves the file open.
+        Finally
         csv_file_parser.Close()
         csv_file_parser.Dispose()
+        End Try
 
     End Sub
 

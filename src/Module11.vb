@@ -49,6 +49,7 @@ Module Module11
             Else
 
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up1ra)
+                Try
                 parser.Delimiters = delimiters
 
                 Dim opm_t2 As Double
@@ -125,8 +126,10 @@ Module Module11
                         Exit While
                     End If
                 End While
+                Finally
                 parser.Close()
                 parser.Dispose()
+                End Try
             End If
         End If
 
@@ -137,6 +140,7 @@ Module Module11
             Else
 
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up2ra)
+                Try
                 parser.Delimiters = delimiters
 
                 Dim opm_t1 As Double
@@ -270,8 +274,10 @@ Module Module11
                         Exit While
                     End If
                 End While
+                Finally
                 parser.Close()
                 parser.Dispose()
+                End Try
             End If
         End If
 

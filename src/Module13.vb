@@ -24,6 +24,7 @@ Module Module13
             End If
 
             parser = My.Computer.FileSystem.OpenTextFieldParser(ubs)
+            Try
             parser.Delimiters = delimiters
 
             While Not parser.EndOfData
@@ -122,8 +123,10 @@ Module Module13
 
             End While
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         End If
 

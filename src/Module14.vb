@@ -16,6 +16,7 @@ Module Module14
             End If
 
             parser = My.Computer.FileSystem.OpenTextFieldParser(upl)
+            Try
             parser.Delimiters = delimiters
 
             While Not parser.EndOfData
@@ -165,8 +166,10 @@ Module Module14
 
             End While
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         End If
 

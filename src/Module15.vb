@@ -25,6 +25,7 @@ Module Module15
         ' The parser and the Data and a1 to a6 fields are not declared here, so the other file
         ' readers share and reuse them.
         parser = My.Computer.FileSystem.OpenTextFieldParser(ura)
+        Try
         parser.Delimiters = delimiters
 
 
@@ -420,8 +421,10 @@ Module Module15
 
         Loop
 
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
 
     End Sub
 

@@ -35,6 +35,7 @@ Module Module18
                     End If
 
                     parser = My.Computer.FileSystem.OpenTextFieldParser(up1pl)
+                    Try
                     parser.Delimiters = delimiters
                     Do While Not parser.EndOfData
                         Data = parser.ReadFields
@@ -138,8 +139,10 @@ Module Module18
                             Exit Do
                         End If
                     Loop
+                    Finally
                     parser.Close()
                     parser.Dispose()
+                    End Try
                 End If
 
                 If up2pl <> "" Then
@@ -149,6 +152,7 @@ Module Module18
                     End If
 
                     parser = My.Computer.FileSystem.OpenTextFieldParser(up2pl)
+                    Try
                     parser.Delimiters = delimiters
                     Do While Not parser.EndOfData
                         Data = parser.ReadFields
@@ -288,8 +292,10 @@ Module Module18
                             Exit Do
                         End If
                     Loop
+                    Finally
                     parser.Close()
                     parser.Dispose()
+                    End Try
                 End If
 
     End Sub

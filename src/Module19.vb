@@ -18,6 +18,7 @@ Module Module19
                     End If
 
                     parser = My.Computer.FileSystem.OpenTextFieldParser(up1qr)
+                    Try
                     parser.Delimiters = delimiters
                     Do While Not parser.EndOfData
                         Data = parser.ReadFields
@@ -54,8 +55,10 @@ Module Module19
                             Exit Do
                         End If
                     Loop
+                    Finally
                     parser.Close()
                     parser.Dispose()
+                    End Try
                 End If
 
                 If up2qr <> "" Then
@@ -64,6 +67,7 @@ Module Module19
                         Exit Sub
                     End If
                     parser = My.Computer.FileSystem.OpenTextFieldParser(up2qr)
+                    Try
                     parser.Delimiters = delimiters
                     Do While Not parser.EndOfData
                         Data = parser.ReadFields
@@ -112,8 +116,10 @@ Module Module19
                             Exit Do
                         End If
                     Loop
+                    Finally
                     parser.Close()
                     parser.Dispose()
+                    End Try
                 End If
 
     End Sub

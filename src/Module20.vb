@@ -113,6 +113,7 @@ Module Module20
                 Exit Sub
             Else
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up2bs)
+                Try
                 parser.Delimiters = delimiters
                 While Not parser.EndOfData
                     Data = parser.ReadFields()
@@ -179,8 +180,10 @@ Module Module20
                         Exit While
                     End If
                 End While
+                Finally
                 parser.Close()
                 parser.Dispose()
+                End Try
             End If
 
         End If

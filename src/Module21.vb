@@ -17,6 +17,7 @@ Module Module21
                 Exit Sub
             Else
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up1ra)
+                Try
                 parser.Delimiters = delimiters
                 While Not parser.EndOfData
                     Data = parser.ReadFields()
@@ -75,8 +76,10 @@ Module Module21
                         Exit While
                     End If
                 End While
+                Finally
                 parser.Close()
                 parser.Dispose()
+                End Try
             End If
 
         End If
@@ -87,6 +90,7 @@ Module Module21
                 Exit Sub
             Else
                 parser = My.Computer.FileSystem.OpenTextFieldParser(up2ra)
+                Try
                 parser.Delimiters = delimiters
                 While Not parser.EndOfData
                     Data = parser.ReadFields()
@@ -190,8 +194,10 @@ Module Module21
                         Exit While
                     End If
                 End While
+                Finally
                 parser.Close()
                 parser.Dispose()
+                End Try
             End If
 
         End If

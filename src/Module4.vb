@@ -8,6 +8,7 @@ Module Module4
         End If
         '
         parser = My.Computer.FileSystem.OpenTextFieldParser(upl)
+        Try
         parser.Delimiters = delimiters
         '
         Dim c1, c2, c3, c4, c5, c6, c7, c8, c9, c10, c11, c12, c13, c14, c15, c16, c17, c18, c19, c20, c21 As Double
@@ -139,8 +140,10 @@ Module Module4
             End If
             '
         End While
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
         '
     End Sub
 End Module

@@ -18,6 +18,7 @@ Module Module5
 
             End If
             parser = My.Computer.FileSystem.OpenTextFieldParser(ura)
+            Try
 
             parser.Delimiters = delimiters
 
@@ -351,8 +352,10 @@ Module Module5
                 End If
 
             End While
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
         End If
 
     End Sub

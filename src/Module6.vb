@@ -14,6 +14,7 @@ Module Module6
                 Exit Sub
             End If
             parser = My.Computer.FileSystem.OpenTextFieldParser(ucf)
+            Try
 
             parser.Delimiters = delimiters
 
@@ -59,8 +60,10 @@ Module Module6
                 End If
 
             End While
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
         End If
 
     End Sub

@@ -21,6 +21,7 @@ Module Module7
                 Exit Sub
             End If
             parser = My.Computer.FileSystem.OpenTextFieldParser(uqr)
+            Try
 
             parser.Delimiters = delimiters
 
@@ -149,8 +150,10 @@ Module Module7
 
 
             End While
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
         End If
 
     End Sub

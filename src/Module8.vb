@@ -48,6 +48,7 @@ Module Module8
             End If
 
             parser = My.Computer.FileSystem.OpenTextFieldParser(up1pl)
+            Try
             parser.Delimiters = delimiters
 
             Do While Not parser.EndOfData
@@ -174,8 +175,10 @@ Module Module8
 
             Loop
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         End If
 
@@ -188,6 +191,7 @@ Module Module8
             End If
 
             parser = My.Computer.FileSystem.OpenTextFieldParser(up2pl)
+            Try
             parser.Delimiters = delimiters
 
             Do While Not parser.EndOfData
@@ -349,8 +353,10 @@ Module Module8
                 End If
             Loop
 
+            Finally
             parser.Close()
             parser.Dispose()
+            End Try
 
         End If
 

@@ -13,6 +13,7 @@ Public Class Value_Buy_2
         'This is code for FILE READ and COMMA SEPARATED string PARSE
 
         Dim myreader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name) 'reads input file
+        Try
 
         Dim currentRow As String() 'temporary string() for parsing
 
@@ -34,8 +35,10 @@ Public Class Value_Buy_2
             ucb6 = currentRow(111)
             ubva = currentRow(117)
         Loop
+        Finally
         myreader.Close()
         myreader.Dispose()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

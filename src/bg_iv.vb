@@ -31,6 +31,7 @@ Public Class bg_iv
 
         ' file_name must name an existing comma-separated file, or opening it throws.
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
 
         MyReader.Delimiters = New String() {","}
         Dim currentRow As String()
@@ -182,7 +183,9 @@ Public Class bg_iv
             g2.Text = ucb6x
             g3.Text = ucbz
         End While
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
     End Sub
 End Class

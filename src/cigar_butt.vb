@@ -39,6 +39,7 @@ n2:
 
         Dim currentRow As String()
         Dim MyReader As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         Dim q() As String = New String(0) {}
         q(0) = ","
         MyReader.Delimiters = q
@@ -197,8 +198,10 @@ n2:
 
         End While
 
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
     End Sub
 

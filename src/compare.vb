@@ -12,6 +12,7 @@ Public Class compare
         Dim aa As String()
         ' file_name must name an existing file, which is read each time the form loads.
         Dim parser As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         parser.Delimiters = New String() {","}
 
         ' Only the fields this form uses are read; the last line of the file stays in effect.
@@ -50,8 +51,10 @@ Public Class compare
             ucb75 = aa(134)
         End While
 
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
 
     End Sub
 

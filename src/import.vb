@@ -54,6 +54,7 @@ Public Class import
         Dim MyReader As _
          Microsoft.VisualBasic.FileIO.TextFieldParser = _
          My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyReader.Delimiters = New String() {","}
         Do While Not MyReader.EndOfData
             tFields = MyReader.ReadFields()
@@ -72,11 +73,13 @@ Public Class import
             ii += 1
             '--------------------------------------------
         Loop
+        Finally
         MyReader.Close()
         MyReader.Dispose()
         '---------------------------------------------------------------
         sw.Close()
         sw.Dispose()
+        End Try
         Refresh()
         '----------------------------------------
         ' Print message to screen

@@ -44,6 +44,7 @@ Public Class normal_roe
         Dim MyInput As Microsoft.VisualBasic.FileIO.TextFieldParser
         Dim currentRow As String()
         MyInput = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         MyInput.Delimiters = New String() {","}
 
         ' Every row overwrites the same variables and text boxes, so only the last row in the file
@@ -209,8 +210,10 @@ Public Class normal_roe
 
         End While
 
+        Finally
         MyInput.Close()
         MyInput.Dispose()
+        End Try
 
 
     End Sub

@@ -12,6 +12,7 @@ Public Class relative
         Dim aa As String()
         ' file_name must name an existing file, which is read each time the form loads.
         Dim parser As FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         parser.Delimiters = New String() {","}
 
         ' Only the fields this form uses are read; the last line of the file stays in effect.
@@ -50,8 +51,10 @@ Public Class relative
             cb45.Text = ucb45
         End While
 
+        Finally
         parser.Close()
         parser.Dispose()
+        End Try
 
     End Sub
 

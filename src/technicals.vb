@@ -167,6 +167,7 @@ Public Class technicals
     Private Sub technicals_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim currentRow As String()
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(file_name)
+        Try
         Dim Hold As String() = {","}
 
         ' Fields are split on commas only.
@@ -345,8 +346,10 @@ Public Class technicals
 
         End While
 
+        Finally
         MyReader.Close()
         MyReader.Dispose()
+        End Try
 
     End Sub
 End Class
