@@ -17,6 +17,7 @@ Module Module13
             Dim _15y5, _15y3 As Double
             Dim _63a, _63b As Double
             Dim _64a, _64b As Double
+            cash = 0
 
             If File.Exists(ubs) = False Then
                 MsgBox("The Balance Sheet File does not exist!", MsgBoxStyle.Exclamation)
@@ -56,8 +57,7 @@ Module Module13
                 If a1 = "Networth" Then networth = Val(a2)
 
                 ' This row resets cash and the Fixed Deposits row adds to it, so Fixed Deposits
-                ' must come after it in the file. Cash is module-level and otherwise keeps the
-                ' previous call's total.
+                ' must come after it in the file. Cash starts at 0 on each call.
                 If a1 = "Cash and Bank Balance" Then cash = Val(a2) : cash = Math.Round(cash, 2) : project_ZZ_edit.cb7.Text = cash.ToString()
 
                 If a1 = "Fixed Deposits" Then cash += Val(a2) : cash = Math.Round(cash, 2) : project_ZZ_edit.cb7.Text = cash.ToString()

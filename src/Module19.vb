@@ -10,6 +10,7 @@ Module Module19
     Sub QR_Sec_edit()
 
                 Dim dilutedEps1, dilutedEps2 As Double
+                pe_p1 = 0 : peg_p1 = 0
 
                 If up1qr <> "" Then
                     If Not IO.File.Exists(up1qr) Then

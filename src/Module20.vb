@@ -15,6 +15,7 @@ Module Module20
     ''' written.
     ''' </summary>
     Sub bs_sec_edit()
+        cash = 0
         cash_p1 = 0
         cash_p2 = 0
         cash_main = 0

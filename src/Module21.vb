@@ -9,6 +9,8 @@ Module Module21
     ''' set in bs_sec_edit, which has to run first for them to match these files.
     ''' </summary>
     Sub RA_SEC_edit()
+        roe_p1 = 0 : npm_p1 = 0 : opm_p1 = 0 : roce_p1 = 0 : err_p1 = 0 : itr_p1 = 0 : eveb_p1 = 0
+        roe_p2 = 0 : npm_p2 = 0 : opm_p2 = 0 : roce_p2 = 0 : err_p2 = 0 : itr_p2 = 0 : eveb_p2 = 0
 
         ' If the peer 1 file is missing, the sub ends here and no averages are written.
         If up1ra <> "" Then                                                                             'Secondary Calculations of Bal for PEER 1
@@ -66,8 +68,7 @@ Module Module21
                         itr_p1 = Val(a2)
                     End If
                     ' The Return On Net Worth row must come earlier in the file. Otherwise roe_p1
-                    ' still holds its value from a previous run, since module variables keep their
-                    ' values between calls.
+                    ' is still 0.
                     If a1 = "Earning Retention Ratio" Then
                         err_p1 = Val(a2) * roe_p1
                     End If
