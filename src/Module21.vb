@@ -161,7 +161,12 @@ Module Module21
 
                         opm_main = Val(project_Y_Edit.cb21.Text)
                         opmp_main = (opm_main * sales_main) / 100
-                        eveb_main = ev_main / opmp_main
+                        ' A zero or negative margin records a multiple of 0, as for the peers.
+                        If opm_main <= 0 Then
+                            eveb_main = 0
+                        Else
+                            eveb_main = ev_main / opmp_main
+                        End If
                         eveb_sec = eveb_main + eveb_p1 + eveb_p2
                         eveb_sec = eveb_sec / 3
                         eveb_sec = Math.Round(eveb_sec, 2)
