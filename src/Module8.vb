@@ -109,9 +109,9 @@ Module Module8
                 If a1 = "Earning Per Share (Rs)" Then
                     epsCur = Val(a2)
                     epsPrev = Val(a3)
-                    ' A zero previous-year value is taken as 1 so the division is defined.
+                    ' A zero or negative previous-year value is taken as 1 so the division is defined.
                     ' Example: 12 against 10 gives (1.2 - 1) * 100 = 20.00 percent.
-                    If epsPrev = 0 Then
+                    If epsPrev <= 0 Then
                         epsPrev = 1
                     End If
                     epsCur = epsCur / epsPrev
@@ -152,7 +152,7 @@ Module Module8
                 If a1 = "Net Sales" Then
                     salesCur = Val(a2)
                     salesPrev = Val(a3)
-                    If salesPrev = 0 Then
+                    If salesPrev <= 0 Then
                         salesPrev = 1
                     End If
 
@@ -244,7 +244,7 @@ Module Module8
                 If a1 = "Earning Per Share (Rs)" Then
                     epsCur = Val(a2)
                     epsPrev = Val(a3)
-                    If epsPrev = 0 Then
+                    If epsPrev <= 0 Then
                         epsPrev = 1
                     End If
                     epsCur = epsCur / epsPrev
@@ -280,7 +280,7 @@ Module Module8
                 If a1 = "Net Sales" Then
                     salesCur = Val(a2)
                     salesPrev = Val(a3)
-                    If salesPrev = 0 Then
+                    If salesPrev <= 0 Then
                         salesPrev = 1
                     End If
 
