@@ -125,16 +125,17 @@ Module Module7
                 End If
 
                 ' This runs for every row, whatever its label, so cb4 ends as trailing EPS times
-                ' 100 over bva. Val turns a blank bva into 0, and Double division then gives
-                ' Infinity or NaN instead of an error.
+                ' 100 over bva. A blank or zero bva leaves cb4 as it was.
                 Dim z1 As Double
 
                 z1 = Val(project_ZZ.cb6.Text)
 
-                z1 = z1 * 100 / Val(project_ZZ.bva.Text)
-                z1 = Math.Round(z1, 2)
+                If Val(project_ZZ.bva.Text) <> 0 Then
+                    z1 = z1 * 100 / Val(project_ZZ.bva.Text)
+                    z1 = Math.Round(z1, 2)
 
-                project_ZZ.cb4.Text = z1.ToString
+                    project_ZZ.cb4.Text = z1.ToString
+                End If
 
                 ' nn is never changed in this module, so only the label decides. Reading ends at
                 ' this row.
