@@ -72,8 +72,8 @@ Public Class Banks
         If (Val(ucb60) <= 2) Then y = y + 1 : sut = " NPA < = 2:      True" & lf & lf Else sut = " NPA < = 2:      False" & lf & lf
         If (Val(ucb4) >= 15) Then y = y + 1 : suc = " ROE > = 15:      True" & lf & lf Else suc = " ROE > = 15:      False" & lf & lf
         ' A book value or EPS of 0 gives Infinity or NaN, which fails the test.
-        If (Val(ucb1) / Val(ubva) <= Val(ucb25)) Then y = y + 1 : sud = " P/BV < = Sector P/BV:      True" & lf & lf Else sud = " P/BV < = Sector P/BV:      False" & lf & lf
-        If (Val(ucb1) / Val(ucb6) <= Val(ucb23)) Then y = y + 1 : sue = " P/E < = Sector P/E:      True" & lf & lf Else sue = " P/E < = Sector P/E:      False" & lf & lf
+        If (Val(ubva) > 0 AndAlso Val(ucb1) / Val(ubva) <= Val(ucb25)) Then y = y + 1 : sud = " P/BV < = Sector P/BV:      True" & lf & lf Else sud = " P/BV < = Sector P/BV:      False" & lf & lf
+        If (Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= Val(ucb23)) Then y = y + 1 : sue = " P/E < = Sector P/E:      True" & lf & lf Else sue = " P/E < = Sector P/E:      False" & lf & lf
         If (Val(ucb12) >= 10) Then y = y + 1 : suf = " CAGR_EPS_5_Year > = 10:      True" & lf & lf Else suf = " CAGR_EPS_5_Year > = 10:      False" & lf & lf
 
         If y = 5 Then a1 = "Total Points out of 5 = " & y.ToString & "  Good Bank Stock : BUY" & lf Else a1 = "Total Points out of 5 = " & y.ToString & "  Not a Good Bank Stock." & lf

@@ -260,7 +260,7 @@ Public Class Graham
 
         ' This test is the product of the two ratios above. It can pass when one of them fails:
         ' P/E 15 and P/BV 1.4 give 21, which is at or below 22.
-        If ((Val(ucb1) / Val(ucb6)) * (Val(ucb1) / Val(ubva))) <= 22 Then
+        If Val(ucb6) > 0 And Val(ubva) > 0 And ((Val(ucb1) / Val(ucb6)) * (Val(ucb1) / Val(ubva))) <= 22 Then
             c1 = c1 + 1
             s4 = " P/E * P/BV < = 22:      True" & lf & lf
         Else

@@ -270,7 +270,7 @@ Public Class High_ROE
 
         ' Floating division, so a zero or blank ucb6 gives Infinity or NaN instead of throwing,
         ' and the test then fails. Example: 300 / 20 = 15 passes only when ucb23 is above 15.
-        If Val(ucb1) / Val(ucb6) < Val(ucb23) Then
+        If Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) < Val(ucb23) Then
             pts = pts + 1
             p1_10 = " P/E < P/E_Sector:      True" + lf + lf
         Else
@@ -279,7 +279,7 @@ Public Class High_ROE
 
         ' Same zero rule as the P/E test. Example: 300 / 200 = 1.5 scores a point; 300 / 100 = 3
         ' does not.
-        If Val(ucb1) / Val(ubva) < 2 Then
+        If Val(ubva) > 0 AndAlso Val(ucb1) / Val(ubva) < 2 Then
             pts = pts + 1
             p1_11 = " P/B < 2:      True" + lf + lf
         Else

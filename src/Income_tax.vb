@@ -220,7 +220,7 @@ Public Class Income_tax
         End If
 
         'P/B < = 2
-        If Val(ucb1) / Val(ubva) <= 2 Then
+        If Val(ubva) > 0 AndAlso Val(ucb1) / Val(ubva) <= 2 Then
             co = co + 1
             a1x = "P/B < = 2:      True" & lf & lf
         Else

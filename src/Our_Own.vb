@@ -354,7 +354,7 @@ Public Class Our_Own
             puc23 = " CR > = 2 and CR < = 3.5:      False" & lf & lf
         End If
         ' A book value of 0 makes P/B infinite or undefined, so this check fails.
-        If Val(ucb1) / Val(ubva) <= 1.5 Then
+        If Val(ubva) > 0 And Val(ucb1) / Val(ubva) <= 1.5 Then
             i = i + 1
             puc16 = " P/B < = 1.5:      True" & lf & lf
         Else

@@ -252,7 +252,7 @@ Public Class Robin
 
         ' If ucb6 is 0 or blank, the Double division gives Infinity or NaN, and both make this
         ' test False.
-        If Val(ucb1) / Val(ucb6) <= 20 Then P1 = P1 + 1 : v12 = " P/E < = 20:      True" & lf & lf Else v12 = " P/E < = 20:      False" & lf & lf
+        If Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= 20 Then P1 = P1 + 1 : v12 = " P/E < = 20:      True" & lf & lf Else v12 = " P/E < = 20:      False" & lf & lf
 
         ' This is an exact string comparison, so any other text in ut4, including a blank, scores
         ' no point.

@@ -198,7 +198,7 @@ Public Class SP_V
         ' Val returns 0 for empty or non-numeric text, so a zero divisor gives Infinity or NaN,
         ' and either compares False here instead of throwing. Example: price 60 over 100 gives
         ' 0.6, sector ratio 1.0 gives a limit of 0.75, so the rule passes.
-        If Val(ucb1) / Val(ubva) <= 0.75 * Val(ucb25) Then
+        If Val(ubva) > 0 AndAlso Val(ucb1) / Val(ubva) <= 0.75 * Val(ucb25) Then
             tot = tot + 1
             rty = " P/BV < = 0.75 * P/BV_Sector:      True" & lf & lf
         Else
@@ -206,7 +206,7 @@ Public Class SP_V
         End If
         ' The same 0.75 limit as the P/BV rule. Example: price 60 over 10 gives 6, sector ratio 12
         ' gives a limit of 9, so the rule passes.
-        If Val(ucb1) / Val(ucb6) <= 0.75 * Val(ucb23) Then
+        If Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= 0.75 * Val(ucb23) Then
             tot = tot + 1
             sv = "P/E < = 0.75 * P/E_Sector:      True" & lf & lf
         Else

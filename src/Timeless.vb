@@ -225,7 +225,7 @@ Public Class Timeless
         End If
 
         ' If ucb6 is 0 and ucb1 is positive, the ratio is Infinity and this test fails.
-        If (Val(ucb1) / Val(ucb6)) <= 10 Then
+        If Val(ucb6) > 0 AndAlso (Val(ucb1) / Val(ucb6)) <= 10 Then
             s = s + 1
             dd = "P/ E < = 10:      True" & lf & lf
         Else

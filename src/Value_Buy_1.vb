@@ -69,8 +69,8 @@ Public Class Value_Buy_1
         ' Normalized ROE is ROE divided by P/BV, as normal_roe computes it.
         If (Val(ucb4) / (Val(ucb1) / Val(ubva)) > 15) Then y = y + 1 : sut = " Normalized ROE > 15:      True" & lf & lf Else sut = " Normalized ROE > 15:      False" & lf & lf
         ' A book value or EPS of 0 gives Infinity or NaN, which fails the test.
-        If (Val(ucb1) / Val(ucb6) <= Val(ucb23)) Then y = y + 1 : suc = " P/E < = Sector P/E:      True" & lf & lf Else suc = " P/E < = Sector P/E:      False" & lf & lf
-        If (Val(ucb1) / Val(ubva) <= Val(ucb25)) Then y = y + 1 : sud = " P/BV < = Sector P/BV:      True" & lf & lf Else sud = " P/BV < = Sector P/BV:      False" & lf & lf
+        If (Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) <= Val(ucb23)) Then y = y + 1 : suc = " P/E < = Sector P/E:      True" & lf & lf Else suc = " P/E < = Sector P/E:      False" & lf & lf
+        If (Val(ubva) > 0 AndAlso Val(ucb1) / Val(ubva) <= Val(ucb25)) Then y = y + 1 : sud = " P/BV < = Sector P/BV:      True" & lf & lf Else sud = " P/BV < = Sector P/BV:      False" & lf & lf
         If (Val(ucb33x) <= 1) Then y = y + 1 : sue = " D/E < = 1:      True" & lf & lf Else sue = " D/E < = 1:      False" & lf & lf
 
         If y = 4 Then a1 = "Total Points out of 4 = " & y.ToString & "  Value Buy : BUY" & lf Else a1 = "Total Points out of 4 = " & y.ToString & "  Not a Value Buy." & lf

@@ -206,10 +206,10 @@ Public Class Value_Momentum
         ' Val returns 0 for blank or non-numeric text, and Double division by zero gives Infinity
         ' or NaN rather than an exception. Any comparison with NaN is False, so the point is lost.
         ' Example: CMP 100, ucb6 5 gives P/E 20, which passes only if ucb23 is above 20.
-        If Val(ucb1) / Val(ucb6) < Val(ucb23) Then count = count + 1 : i = i + "True" & lf & lf Else i = i + "False" & lf & lf
+        If Val(ucb6) > 0 AndAlso Val(ucb1) / Val(ucb6) < Val(ucb23) Then count = count + 1 : i = i + "True" & lf & lf Else i = i + "False" & lf & lf
         ' PEG is the same P/E divided by ucb6x: P/E 20 with ucb6x 10 gives 2, compared against
         ' ucb72.
-        If Val(ucb1) / Val(ucb6) / Val(ucb6x) < Val(ucb72) Then count = count + 1 : j = j + "True" & lf & lf Else j = j + "False" & lf & lf
+        If Val(ucb6) > 0 AndAlso Val(ucb6x) > 0 AndAlso Val(ucb1) / Val(ucb6) / Val(ucb6x) < Val(ucb72) Then count = count + 1 : j = j + "True" & lf & lf Else j = j + "False" & lf & lf
         Dim EV As Double
         ' Example: 100 * 1000 + 500 + 200 - 300 = 100400.
         EV = Val(ucb1) * Val(ucb10) + Val(ucb8) + Val(ucb8x) - Val(ucb7)

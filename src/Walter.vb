@@ -240,7 +240,7 @@ Me.Refresh()
         ' Val returns a Double, so a zero book value does not throw. Division gives Infinity, or
         ' NaN when price is also 0, and both compare as False, so the rule fails. For example,
         ' price 80 and book value 100 give 0.8, which passes.
-        If Val(ucb1) / Val(ubva) <= 1 Then
+        If Val(ubva) > 0 AndAlso Val(ucb1) / Val(ubva) <= 1 Then
             all_count = all_count + 1
             a11 = "P/BV < = 1.0:      True" & lf & lf
         Else
