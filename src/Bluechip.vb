@@ -244,7 +244,7 @@ Public Class Bluechip
             a12 = " IC > = 5:" & "      " & "False" & lf & lf
         End If
 
-        If Val(ucb22) > 2 * Val(ucbz) Then
+        If Val(ucb22) >= 2 * Val(ucbz) Then
             total_point = total_point + 1
             a13 = " ROCE > = 2 * GOI_Bond:" & "      " & "True" & lf & lf
         Else

@@ -245,17 +245,16 @@ Public Class Moat
             p3 = " CAGR_Sales_5_Year > = 1.3 * CAGR_Sales_Sector_5_year:      False" + lf + lf
         End If
 
-        ' This test is strictly greater than, so a value exactly twice ucbz fails; with ucbz at 7,
-        ' ucb4 must exceed 14.
-        If Val(ucb4) > 2 * Val(ucbz) Then
+        ' A value exactly twice ucbz passes; with ucbz at 7, ucb4 must reach 14.
+        If Val(ucb4) >= 2 * Val(ucbz) Then
             r = r + 1
             p4 = " ROE > = 2 * GOI_Bond:      True" + lf + lf
         Else
             p4 = " ROE > = 2 * GOI_Bond:      False" + lf + lf
         End If
 
-        ' This uses the same strict bound as the previous test, applied to ucb22.
-        If Val(ucb22) > 2 * Val(ucbz) Then
+        ' This uses the same bound as the previous test, applied to ucb22.
+        If Val(ucb22) >= 2 * Val(ucbz) Then
             r = r + 1
             p5 = " ROCE > = 2 * GOI_Bond:      True" + lf + lf
         Else

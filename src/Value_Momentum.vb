@@ -214,9 +214,8 @@ Public Class Value_Momentum
         ' Example: 100 * 1000 + 500 + 200 - 300 = 100400.
         EV = Val(ucb1) * Val(ucb10) + Val(ucb8) + Val(ucb8x) - Val(ucb7)
         ' ucb13 is applied as a percentage of ucb21. Example: 50000 * 20 / 100 = 10000, so EV
-        ' 100400 gives 10.04 and earns no point. The test is strict, so a ratio of exactly 10 also
-        ' fails.
-        If EV / (Val(ucb21) * Val(ucb13) / 100) < 10 Then count = count + 1 : k = k + "True" & lf & lf Else k = k + "False" & lf & lf
+        ' 100400 gives 10.04 and earns no point. A ratio of exactly 10 passes.
+        If EV / (Val(ucb21) * Val(ucb13) / 100) <= 10 Then count = count + 1 : k = k + "True" & lf & lf Else k = k + "False" & lf & lf
         ' Exact, case-sensitive text match; "UP" or "up" scores nothing.
         If ut4 = "Up" Then count = count + 1 : l = l + "True" & lf & lf Else l = l + "False" & lf & lf
         ' Inclusive limit: with ucb1x 200 the limit is 150, and a CMP of exactly 150 passes.
