@@ -26,9 +26,10 @@ Module Module10
         debt_p1 = 0
         debt_p2 = 0
         debt_main = 0
+        ev_p1 = 0
 
-        ' An empty path skips this peer. A path to a missing file ends the whole routine before
-        ' any sector figure is written.
+        ' An empty path skips this peer, which then counts as 0 in the sector averages. A path to a
+        ' missing file ends the whole routine before any sector figure is written.
         If (up1bs <> "") Then
             If (Not System.IO.File.Exists(up1bs)) Then
                 MsgBox("The Balance Sheet File does not exist for PEER 1.", MsgBoxStyle.Exclamation)
@@ -182,8 +183,8 @@ Module Module10
 
                         ' Worked example: EV 600 on sales 1200 is 0.5. With 0.8 and 1.1 for the
                         ' other two, (0.5 + 0.8 + 1.1) / 3 = 0.8. A zero sales figure gives
-                        ' Infinity or NaN rather than an error.
-                        ttt = (ev_p1 / p1sales) + (ev_p2 / p2sales) + (ev_main / sales_main)
+                        ' Infinity or NaN rather than an error; a peer 1 EV of 0 counts as 0.
+                        ttt = If(ev_p1 = 0, 0, ev_p1 / p1sales) + (ev_p2 / p2sales) + (ev_main / sales_main)
                         ttt = ttt / 3
                         ttt = Math.Round(ttt, 2)
 
@@ -194,7 +195,7 @@ Module Module10
                         ' Capital employed for the company under study is taken from three screen
                         ' fields.
                         ttemp = Val(project_Y.cb18.Text) + Val(project_Y.cb19.Text) + Val(project_ZZ.cb8.Text)
-                        evbyce_sec = (ev_main / ttemp) + (ev_p1 / ce_p1) + (ev_p2 / ce_p2)
+                        evbyce_sec = (ev_main / ttemp) + If(ev_p1 = 0, 0, ev_p1 / ce_p1) + (ev_p2 / ce_p2)
                         evbyce_sec = evbyce_sec / 3
                         evbyce_sec = Math.Round(evbyce_sec, 2)
 

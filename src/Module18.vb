@@ -23,10 +23,11 @@ Module Module18
                 Dim msg5, msg6, msg7, msg8 As String
                 Dim epsLatest2, epsOldest2, epsCurrent2, epsPrevious2, price2, salesLatest2, salesOldest2, salesCurrent2, salesPrevious2, bookPrice2, mainPrice, avgPriceToSales, avgSalesGrowth, avgSalesYoY, mainSharePrice, mainShares As Double
 
-                ' Only the share counts are reset here. Other peer figures keep earlier values
-                ' when a peer's file path is empty.
+                ' The share counts and the peer 1 figures are reset here, so an empty peer 1 path
+                ' counts as 0. Peer 2's are not: the averages are written only from peer 2's file.
                 p1_sh = 0
                 p2_sh = 0
+                eps_g_p1 = 0 : eps_y_p1 = 0 : mktcap_p1 = 0 : p1sales = 0 : p1_sales_g = 0 : p1_sales_y = 0 : pbv1 = 0
 
                 If up1pl <> "" Then
                     If Not IO.File.Exists(up1pl) Then
@@ -243,7 +244,7 @@ Module Module18
                             ' Each company's ratio counts equally. Example: 4, 2 and 3 average to
                             ' 3. A zero sales figure gives an infinite term, because Double
                             ' division by zero does not raise an error.
-                            avgPriceToSales = (mktcap_main / sales_main) + (mktcap_p1 / p1sales) + (mktcap_p2 / p2sales)
+                            avgPriceToSales = (mktcap_main / sales_main) + If(mktcap_p1 = 0, 0, mktcap_p1 / p1sales) + (mktcap_p2 / p2sales)
                             avgPriceToSales /= 3
                             avgPriceToSales = Math.Round(avgPriceToSales, 2)
                             project_ZZ_edit.cb27.Text = avgPriceToSales.ToString

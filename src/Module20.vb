@@ -31,6 +31,8 @@ Module Module20
         debt_p1 = 0
         debt_p2 = 0
         debt_main = 0
+        ' An empty peer 1 path leaves its EV at 0, which counts as 0 in the averages.
+        ev_p1 = 0
 
         If up1bs <> "" Then                                                                             'Secondary Calculations of Bal for PEER 1
             If IO.File.Exists(up1bs) = False Then
@@ -164,8 +166,8 @@ Module Module20
                         ev_main = mktcap_main + Val(project_ZZ_edit.cb8.Text) + Val(project_ZZ_edit.cb8x.Text) - Val(project_ZZ_edit.cb7.Text)
                         ' For example, EV/sales of 2, 3 and 4 average to 3.00. A zero sales figure
                         ' gives Infinity or NaN rather than an error, and that result is shown as
-                        ' text.
-                        Dim evbys_sec As Double = (ev_p1 / p1sales) + (ev_p2 / p2sales) + (ev_main / sales_main)
+                        ' text. A peer 1 EV of 0 counts as 0.
+                        Dim evbys_sec As Double = If(ev_p1 = 0, 0, ev_p1 / p1sales) + (ev_p2 / p2sales) + (ev_main / sales_main)
                         evbys_sec = evbys_sec / 3
                         evbys_sec = Math.Round(evbys_sec, 2)
                         project_ZZ_edit.cb16.Text = evbys_sec.ToString
@@ -174,7 +176,7 @@ Module Module20
                         ' ce_p2 take for the peers.
                         Dim sep As Double = Val(project_Y_Edit.cb18.Text) + Val(project_Y_Edit.cb19.Text)
 
-                        evbyce_sec = (ev_main / sep) + (ev_p1 / ce_p1) + (ev_p2 / ce_p2)
+                        evbyce_sec = (ev_main / sep) + If(ev_p1 = 0, 0, ev_p1 / ce_p1) + (ev_p2 / ce_p2)
                         evbyce_sec = evbyce_sec / 3
                         evbyce_sec = Math.Round(evbyce_sec, 2)
                         project_ZZ_edit.cb76.Text = evbyce_sec.ToString

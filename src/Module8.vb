@@ -26,12 +26,14 @@ Module Module8
 
     ''' <summary>
     ''' Reads the P &amp; L files of peer 1 and peer 2, then writes three-company averages to
-    ''' project_ZZ. Only p1_sh and p2_sh are reset here. The other module fields keep values from an
-    ''' earlier call until they are overwritten.
+    ''' project_ZZ. The share counts and the peer 1 figures are reset here, so an empty peer 1 path
+    ''' counts as 0. The other module fields keep values from an earlier call until they are
+    ''' overwritten.
     ''' </summary>
     Sub PL_sec()
         p1_sh = 0
         p2_sh = 0
+        eps_g_p1 = 0 : eps_y_p1 = 0 : mktcap_p1 = 0 : p1sales = 0 : p1_sales_g = 0 : p1_sales_y = 0 : pbv1 = 0
 
         Dim strs As String
         Dim epsLatest, epsOld, epsCur, epsPrev, price As Double
@@ -294,7 +296,7 @@ Module Module8
 
 
                 ' All cross-company averages are built here. They are written only when a peer 2
-                ' file is given, and they use whatever peer 1 values are held at that moment.
+                ' file is given, and a peer 1 with no file counts as 0.
                 If a1 = "Book Value (Rs)" Then
                     priceMain = Val(project.cb1.Text)
                     sharesMain = Val(project_Y.cb10.Text)
@@ -303,7 +305,7 @@ Module Module8
                     sales_main = Val(project_Y.cb13.Text)
                     ' Each term is a market cap to sales ratio, for the main company, peer 1 and
                     ' peer 2 in turn.
-                    pbv2a = mktcap_main / sales_main + mktcap_p1 / p1sales + mktcap_p2 / p2sales
+                    pbv2a = mktcap_main / sales_main + If(mktcap_p1 = 0, 0, mktcap_p1 / p1sales) + mktcap_p2 / p2sales
                     pbv2a = pbv2a / 3
                     pbv2a = Math.Round(pbv2a, 2)
                     project_ZZ.cb27.Text = pbv2a.ToString

@@ -169,6 +169,32 @@ Public Class EquityDataFileTests
     End Sub
 
     <Fact>
+    Public Sub GotoNextCountsAnEmptyPeer1AsZeroInTheSectorAverages()
+        ' Sample files without peer 1: EV/sales, EV/capital employed and market cap/sales average
+        ' the company, 0 and peer 2, in the edit chain and in the new-data wizard.
+        PickEqu(17, "", 18, "", 20, "", 21, "")
+        AppForms.project_edit.Show()
+        Dim steps As New Dictionary(Of Type, String()) From {{GetType(project_X_edit), {"OK"}}}
+        Modal(Sub() AppForms.project_edit.Button11.PerformClick(), Walker(steps, New List(Of Form)))
+        Dim z As project_ZZ_edit = AppForms.project_ZZ_edit
+        ' EV 1451000 on sales 825000 and 252200 on 118000; EV over equity and reserves 441000 and
+        ' 66640; market cap 1452000 and 214200 on the same sales.
+        Assert.Equal({"1.3", "2.36", "1.19"}, {z.cb16.Text, z.cb76.Text, z.cb27.Text})
+        Dim page1 As project = AppForms.project
+        page1.Show()
+        page1.cb1.Text = "2420" : AppForms.project_X.xp2.Text = "3150"
+        page1.bs.Text = "demo_bs.csv" : page1.pl.Text = "demo_pl.csv" : page1.cf.Text = "demo_cf.csv"
+        page1.ra.Text = "demo_ra.csv" : page1.qr.Text = "demo_qr.csv"
+        page1.p2bs.Text = "peer2_bs.csv" : page1.p2pl.Text = "peer2_pl.csv"
+        page1.p2ra.Text = "peer2_ra.csv" : page1.p2qr.Text = "peer2_qr.csv"
+        steps = New Dictionary(Of Type, String()) From {{GetType(project_X), {"OK"}}}
+        Modal(Sub() page1.Button11.PerformClick(), Walker(steps, New List(Of Form)))
+        Dim zz As project_ZZ = AppForms.project_ZZ
+        ' This chain's capital employed includes debt: 465000 and 104640.
+        Assert.Equal({"1.3", "1.84", "1.19"}, {zz.cb16.Text, zz.cb76.Text, zz.cb27.Text})
+    End Sub
+
+    <Fact>
     Public Sub ImportWritesTheTemplateValuesAsAnEquOfTheSameName()
         UseSample()
         Dim sample As String() = Fields(file_name)
